@@ -114,6 +114,62 @@ Partial Public Class FrmSettingAkta
         End Try
     End Function
 
+    ''' <summary>
+    ''' Applies the setting on the form to the active document without saving it to the INI file.
+    ''' Sizes are in centimetres, with a comma or a dot as the decimal mark.
+    ''' </summary>
+    Private Sub CmdProses_Click(sender As System.Object, e As System.EventArgs)
+        Dim stp As Integer
+
+        Try
+            stp = 1
+            If Not SimpanSettingAkta(False) Then Exit Sub
+            Dim xApps As Microsoft.Office.Interop.Word.Application = Globals.ThisAddIn.Application
+
+            stp = 2
+            With xApps.ActiveDocument.PageSetup
+                .PageWidth = xApps.CentimetersToPoints(Val(Cfg.Akta.LebarKertas.Replace(",", ".")))
+                .PageHeight = xApps.CentimetersToPoints(Val(Cfg.Akta.PanjangKertas.Replace(",", ".")))
+                .LeftMargin = xApps.CentimetersToPoints(Val(Cfg.Akta.BatasKiri.Replace(",", ".")))
+                .RightMargin = xApps.CentimetersToPoints(Val(Cfg.Akta.BatasKanan.Replace(",", ".")))
+                .TopMargin = xApps.CentimetersToPoints(Val(Cfg.Akta.BatasAtas.Replace(",", ".")))
+                .BottomMargin = xApps.CentimetersToPoints(Val(Cfg.Akta.BatasBawah.Replace(",", ".")))
+            End With
+
+            stp = 3
+            xApps.Selection.WholeStory()
+            xApps.Selection.Font.Name = Cfg.Akta.JenisHuruf
+            xApps.Selection.Font.Size = Val(Cfg.Akta.UkuranHuruf.Replace(",", "."))
+            xApps.Selection.Font.Position = Val(Cfg.Akta.PosisiHuruf.Replace(",", "."))
+
+            stp = 4
+            If ChkHapusBaris.Checked Then
+                ' From the last paragraph back, so the numbering of those still to check stays.
+                For i As Integer = xApps.ActiveDocument.Paragraphs.Count To 1 Step -1
+                    If xApps.ActiveDocument.Paragraphs(i).Range.Text = vbCr Then xApps.ActiveDocument.Paragraphs(i).Range.Delete()
+                Next
+            End If
+
+            stp = 5
+            If ChkTrackChanges.Checked Then
+                xApps.Selection.WholeStory()
+                xApps.WordBasic.AcceptAllChangesInDoc()
+                xApps.ActiveWindow.View.ShowRevisionsAndComments = False
+                xApps.ActiveWindow.View.RevisionsView = Microsoft.Office.Interop.Word.WdRevisionsView.wdRevisionsViewFinal
+            End If
+
+            stp = 6
+            If ChkHapusTabStop.Checked Then
+                xApps.Selection.WholeStory()
+                xApps.Selection.ParagraphFormat.TabStops.ClearAll()
+            End If
+            xApps.Selection.HomeKey(Microsoft.Office.Interop.Word.WdUnits.wdStory)
+
+        Catch ex As Exception
+            MsgBox("CmdProses_Click step " & stp & " : " & ex.Message, vbInformation, NamaAplikasi)
+        End Try
+    End Sub
+
     Private Sub CmdTutup_Click(sender As System.Object, e As System.EventArgs) Handles CmdTutup.Click
         Me.Close()
     End Sub

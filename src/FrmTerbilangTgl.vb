@@ -27,7 +27,7 @@ Public Class FrmTerbilangTgl
             Dim bulan As String
             Dim tahun As String
 
-            hari = CStr(Day(Now))
+            hari = CStr(DateAndTime.Day(Now))
             bulan = CStr(Month(Now))
             tahun = CStr(Year(Now))
 

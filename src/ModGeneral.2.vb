@@ -212,7 +212,7 @@ Module ModTerbilang
             Teks = "" : strAntara = ""
 
             intTahap = 3
-            intTgl = Day(StrTgl) : intBulan = Month(StrTgl) : intTahun = Year(StrTgl)
+            intTgl = DateAndTime.Day(StrTgl) : intBulan = Month(StrTgl) : intTahun = Year(StrTgl)
 
             intTahap = 4
             If TambahKataTahun Then

@@ -78,5 +78,11 @@ Module ModGeneral
         ' This is Nothing when no match was found.
         Return arrStr
     End Function
+    ''' <summary>
+    ''' Gives its arguments as an array, as the Array function of VB6 did.
+    ''' </summary>
+    Public Function Array(ByVal ParamArray Isi() As Object) As Object
+        Return Isi
+    End Function
 
 End Module
