@@ -406,9 +406,9 @@ Namespace Microsoft.Office.Interop.Word
             Return lines.Count - 1
         End Function
 
-        ''' <summary>Points from the left margin to position p in its line.</summary>
-        Friend Function XOf(p As Integer) As Single
-            Dim line As LayoutLine = LayoutLines()(LineIndexOf(p))
+        ''' <summary>Points from the left margin to position p in line k.</summary>
+        Friend Function XOf(p As Integer, k As Integer) As Single
+            Dim line As LayoutLine = LayoutLines()(k)
             Dim x As Single = line.Offset
             For i As Integer = line.Start To p - 1
                 x += Main.Chars(i).Width

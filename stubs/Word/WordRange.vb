@@ -113,24 +113,29 @@ Namespace Microsoft.Office.Interop.Word
                 Dim p As Integer = If(Story.Box Is Nothing, _start, Story.Box.Anchor)
                 Dim active As Integer = If(Story.Box Is Nothing, _end, p)
                 Dim lines As List(Of LayoutLine) = d.LayoutLines()
-                Dim line As LayoutLine = lines(d.LineIndexOf(p))
+                Dim k As Integer = LineAt(p)
                 Select Case Type
                     Case WdInformation.wdNumberOfPagesInDocument
                         Return d.PageCount
                     Case WdInformation.wdActiveEndAdjustedPageNumber, WdInformation.wdActiveEndPageNumber
-                        Return lines(d.LineIndexOf(active)).Page
+                        Return lines(LineAt(active)).Page
                     Case WdInformation.wdFirstCharacterLineNumber
-                        Return line.LineOnPage
+                        Return lines(k).LineOnPage
                     Case WdInformation.wdVerticalPositionRelativeToPage
-                        Return line.Top
+                        Return lines(k).Top
                     Case WdInformation.wdHorizontalPositionRelativeToPage
-                        Return d.PageSetup.LeftMargin + d.XOf(p)
+                        Return d.PageSetup.LeftMargin + d.XOf(p, k)
                     Case WdInformation.wdHorizontalPositionRelativeToTextBoundary
-                        Return d.XOf(p)
+                        Return d.XOf(p, k)
                 End Select
                 Throw New ArgumentException("Information " & Type.ToString() & " is not kept by this stand-in.")
             End Get
         End Property
+
+        ''' <summary>The line of position p: a position at a line wrap starts the next line.</summary>
+        Friend Overridable Function LineAt(p As Integer) As Integer
+            Return Doc.LineIndexOf(p)
+        End Function
 
         Friend Function FontAt(p As Integer) As FontData
             Dim i As Integer = If(p > 0 AndAlso Story.Chars(p - 1).Ch <> vbCr, p - 1, Math.Min(p, Story.Length - 1))
@@ -142,6 +147,8 @@ Namespace Microsoft.Office.Interop.Word
         Inherits Range
         Private _pendingFont As FontData
         Private _shapes As List(Of Shape)
+        ''' <summary>Set by EndKey at a line wrap: the cursor stands at the end of the line above.</summary>
+        Private _endOfLine As Boolean
         Public ReadOnly Property Find As New Find(Me)
 
         Friend Sub New(doc As Document)
@@ -155,7 +162,12 @@ Namespace Microsoft.Office.Interop.Word
             _end = Math.Max(_start, Math.Min([end], story.Length))
             _pendingFont = Nothing
             _shapes = Nothing
+            _endOfLine = False
         End Sub
+        Friend Overrides Function LineAt(p As Integer) As Integer
+            If _endOfLine AndAlso p = _end Then Return Doc.LineIndexOf(p) - 1
+            Return Doc.LineIndexOf(p)
+        End Function
         Friend Sub SelectShapes(list As List(Of Shape))
             _shapes = list
         End Sub
@@ -278,9 +290,9 @@ Namespace Microsoft.Office.Interop.Word
                 Return Story Is Doc.Main
             End Get
         End Property
-        ''' <summary>The line of the active end, which is End when the selection is extended.</summary>
+        ''' <summary>The line of the active end, End, which closes the line of the character before it.</summary>
         Private Function ActiveLine() As Integer
-            Return Doc.LineIndexOf(_end)
+            Return If(_end > _start, Doc.LineIndexOf(_end - 1), LineAt(_end))
         End Function
         Private Function LineEnd(k As Integer) As Integer
             Dim line As LayoutLine = Doc.LayoutLines()(k)
@@ -293,7 +305,7 @@ Namespace Microsoft.Office.Interop.Word
             If u = WdUnits.wdStory OrElse Not InMain Then
                 MoveTo(0, Extend)
             Else
-                MoveTo(Doc.LayoutLines()(Doc.LineIndexOf(_start)).Start, Extend)
+                MoveTo(Doc.LayoutLines()(LineAt(_start)).Start, Extend)
             End If
             Return 0
         End Function
@@ -303,7 +315,9 @@ Namespace Microsoft.Office.Interop.Word
             If u = WdUnits.wdStory OrElse Not InMain Then
                 MoveTo(Story.Length - 1, Extend)
             Else
-                MoveTo(LineEnd(ActiveLine()), Extend)
+                Dim k As Integer = ActiveLine()
+                MoveTo(LineEnd(k), Extend)
+                _endOfLine = (LineEnd(k) = Doc.LayoutLines()(k).End)
             End If
             Return 0
         End Function
@@ -317,9 +331,9 @@ Namespace Microsoft.Office.Interop.Word
         Private Function MoveLines(n As Integer, Extend As Object) As Integer
             If Not InMain Then Return 0
             Dim p As Integer = If(Extend IsNot Nothing AndAlso CInt(Extend) = WdMovementType.wdExtend, _end, _start)
-            Dim k As Integer = Doc.LineIndexOf(p)
+            Dim k As Integer = LineAt(p)
             Dim target As Integer = Math.Max(0, Math.Min(k + n, Doc.LayoutLines().Count - 1))
-            Dim x As Single = Doc.XOf(p)
+            Dim x As Single = Doc.XOf(p, k)
             Dim q As Integer = Doc.PosAtX(target, x)
             q = Math.Min(q, LineEnd(target))
             MoveTo(q, Extend)
@@ -342,7 +356,7 @@ Namespace Microsoft.Office.Interop.Word
         Public Function [GoTo](Optional What As Object = Nothing, Optional Which As Object = Nothing, Optional Count As Object = Nothing, Optional Name As Object = Nothing) As Range
             Dim d As Document = Doc
             Dim lines As List(Of LayoutLine) = d.LayoutLines()
-            Dim k As Integer = d.LineIndexOf(If(InMain, _start, Story.Box.Anchor))
+            Dim k As Integer = If(InMain, LineAt(_start), d.LineIndexOf(Story.Box.Anchor))
             If What IsNot Nothing AndAlso CInt(What) = WdGoToItem.wdGoToLine Then
                 Dim target As Integer = Math.Max(0, k - If(Count Is Nothing, 1, CInt(Count)))
                 Place(d.Main, lines(target).Start, lines(target).Start)
