@@ -865,17 +865,17 @@ Public Class FrmProsesMinutaSalinan
             'rubah variable PlusBaris biar dapat 1 page breaks itu 4 halaman terahir di talriNixMsWord.vbs jadi:
             If ChkModel1.Checked = True Then k = 7
             If ChkModel2.Checked = True Then k = 5
-            'jika keterangan notaris ditampilkan
-            If ChkTampilNamaNotaris.Checked = True Then k = 0
+            'jika keterangan notaris tidak ditampilkan
+            If ChkTampilNamaNotaris.Checked = False Then k = 0
             'jika baris terakhir akta melebihi 24 baris, lupakan nama notaris
             If NamaNotaris >= 24 Then k = 0
             'mulai
             PlusBaris = PlusBaris + 1 + k
-            ' PlusBaris now counts the inserted breaks, plus one line, plus k reserved lines. k
-            ' stays 7 (Model 1) or 5 (Model 2) only when the name is not shown and the last line
-            ' is below 24; otherwise it is 0. Example: two breaks with Model 1 and the name hidden
-            ' give 2 + 1 + 7 = 10 lines up; with the name shown the result is 3. The cursor lands
-            ' where the closing slanted line is drawn below.
+            ' PlusBaris now counts the inserted breaks, plus one line, plus the k lines of the name
+            ' block. k stays 7 (Model 1) or 5 (Model 2) only when the name is shown and the last
+            ' line is below 24; otherwise it is 0. Example: two breaks with Model 1 and the name
+            ' shown give 2 + 1 + 7 = 10 lines up; with the name hidden the result is 3. The cursor
+            ' lands where the closing slanted line is drawn below.
             xApps.Selection.MoveUp(unit:=Word.WdUnits.wdLine, Count:=PlusBaris)
 
             'membuat garis miring di bawah page break

@@ -82,7 +82,8 @@ Namespace Microsoft.Office.Interop.Word
             Else
                 sb.AppendFormat(c, " ({0:0.#}, {1:0.#})-({2:0.#}, {3:0.#})", X1, Y1, X2, Y2)
             End If
-            sb.AppendFormat(" line #{0:X6}{1}", LineColor, If(LineVisible = 0, " hidden", ""))
+            ' Word keeps colours as BGR: red is &HFF.
+            sb.AppendFormat(" line #{0:X2}{1:X2}{2:X2}{3}", LineColor And &HFF, (LineColor >> 8) And &HFF, (LineColor >> 16) And &HFF, If(LineVisible = 0, " hidden", ""))
             If IsTextBox Then
                 sb.Append(" text """).Append(Story.Text(0, Story.Length - 1).Replace(ChrW(1), "").Replace(vbCr, " / ")).Append("""")
                 For Each ch As CharInfo In Story.Chars
