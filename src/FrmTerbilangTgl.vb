@@ -13,8 +13,8 @@ Public Class FrmTerbilangTgl
             Me.Icon = FrmUtamaX.Icon
 
             tStep = 3
-            ' The value "1" selects Setelah. Any other value selects Sebelum.
-            If Cfg.Opsi.AngkaLaluTerbilang = "1" Then
+            ' As in FrmSetting, any value but "0" (Ya, the number first) selects Setelah; "0" selects Sebelum.
+            If Cfg.Opsi.AngkaLaluTerbilang <> "0" Then
                 OptSebelum.Checked = False
                 OptSetelah.Checked = True
             Else
@@ -63,7 +63,7 @@ Public Class FrmTerbilangTgl
 
             OptSebelum.Enabled = True
             OptSetelah.Enabled = True
-            If Cfg.Opsi.AngkaLaluTerbilang = "1" Then
+            If Cfg.Opsi.AngkaLaluTerbilang <> "0" Then
                 OptSetelah.Checked = True
                 OptSebelum.Checked = False
             Else
