@@ -339,6 +339,7 @@ Public Class FrmSetting
             ' The stored words match the ones the load side compares against in lower case.
             Cfg.Opsi.JamPukul = IIf(OptPukul.Checked = True, "pukul", "jam")
             Cfg.Opsi.LebihLewat = IIf(OptLWLebih.Checked = True, "lebih", "lewat")
+            Cfg.Opsi.ZonaWaktu = CboZonaWaktu.Text
             Cfg.Opsi.WIB = TxtWib.Text
             Cfg.Opsi.WITA = TxtWita.Text
             Cfg.Opsi.WIT = TxtWit.Text

@@ -420,8 +420,8 @@ L0:
 
 
     ''' <summary>
-    ''' Writes the Profil, Minuta and Penutup sections. NamaBahasa1 and NamaBahasa2 are not written
-    ''' here, so they keep whatever the INI file or the load defaults give.
+    ''' Writes the Profil, Minuta, Penutup, Opsi, Hari and Bulan sections. NamaBahasa1 and
+    ''' NamaBahasa2 are not written here, so they keep whatever the INI file or the load defaults give.
     ''' </summary>
     Public Function SimpanConfigMinutaDkk() As Boolean
         '=====================================
@@ -459,6 +459,50 @@ L0:
         WriteINI("Penutup", "IsiBahasa1Baris2", Cfg.Penutup.IsiBahasa1Baris2)
         WriteINI("Penutup", "IsiBahasa2Baris1", Cfg.Penutup.IsiBahasa2Baris1)
         WriteINI("Penutup", "IsiBahasa2Baris2", Cfg.Penutup.IsiBahasa2Baris2)
+
+        WriteINI("Opsi", "TambahTulisanTahun", Cfg.Opsi.TambahTulisanTahun)
+        WriteINI("Opsi", "TambahTulisanPukul", Cfg.Opsi.TambahTulisanPukul)
+        WriteINI("Opsi", "PemisahJam", Cfg.Opsi.PemisahJam)
+        WriteINI("Opsi", "JamPukul", Cfg.Opsi.JamPukul)
+        WriteINI("Opsi", "LebihLewat", Cfg.Opsi.LebihLewat)
+        WriteINI("Opsi", "ZonaWaktu", Cfg.Opsi.ZonaWaktu)
+        WriteINI("Opsi", "WIB", Cfg.Opsi.WIB)
+        WriteINI("Opsi", "WITA", Cfg.Opsi.WITA)
+        WriteINI("Opsi", "WIT", Cfg.Opsi.WIT)
+        WriteINI("Opsi", "AngkaLaluTerbilang", Cfg.Opsi.AngkaLaluTerbilang)
+        WriteINI("Opsi", "MataUang", Cfg.Opsi.MataUang)
+        WriteINI("Opsi", "MataUangSimbol", Cfg.Opsi.MataUangSimbol)
+        WriteINI("Opsi", "SpasiSetelahUang", Cfg.Opsi.SpasiSetelahUang)
+        WriteINI("Opsi", "TitikKoma", Cfg.Opsi.TitikKoma)
+        WriteINI("Opsi", "KomaLebih", Cfg.Opsi.KomaLebih)
+        WriteINI("Opsi", "PlusTengahkan", Cfg.Opsi.PlusTengahkan)
+        WriteINI("Opsi", "PlusTengahkanJudul", Cfg.Opsi.PlusTengahkanJudul)
+        WriteINI("Opsi", "GarisDatarPakaiLine", Cfg.Opsi.GarisDatarPakaiLine)
+        WriteINI("Opsi", "FormatHariBulan", Cfg.Opsi.FormatHariBulan)
+        WriteINI("Opsi", "TambahSpasiSebelumGarisDatar", Cfg.Opsi.TambahSpasiSebelumGarisDatar)
+        WriteINI("Opsi", "AturIndentOtomatis", Cfg.Opsi.AturIndentOtomatis)
+
+        WriteINI("Hari", "Pertama", Cfg.Hari.Pertama)
+        WriteINI("Hari", "Minggu", Cfg.Hari.Minggu)
+        WriteINI("Hari", "Senin", Cfg.Hari.Senin)
+        WriteINI("Hari", "Selasa", Cfg.Hari.Selasa)
+        WriteINI("Hari", "Rabu", Cfg.Hari.Rabu)
+        WriteINI("Hari", "Kamis", Cfg.Hari.Kamis)
+        WriteINI("Hari", "Jumat", Cfg.Hari.Jumat)
+        WriteINI("Hari", "Sabtu", Cfg.Hari.Sabtu)
+
+        WriteINI("Bulan", "Januari", Cfg.Bulan.Januari)
+        WriteINI("Bulan", "Februari", Cfg.Bulan.Februari)
+        WriteINI("Bulan", "Maret", Cfg.Bulan.Maret)
+        WriteINI("Bulan", "April", Cfg.Bulan.April)
+        WriteINI("Bulan", "Mei", Cfg.Bulan.Mei)
+        WriteINI("Bulan", "Juni", Cfg.Bulan.Juni)
+        WriteINI("Bulan", "Juli", Cfg.Bulan.Juli)
+        WriteINI("Bulan", "Agustus", Cfg.Bulan.Agustus)
+        WriteINI("Bulan", "September", Cfg.Bulan.September)
+        WriteINI("Bulan", "Oktober", Cfg.Bulan.Oktober)
+        WriteINI("Bulan", "Nopember", Cfg.Bulan.Nopember)
+        WriteINI("Bulan", "Desember", Cfg.Bulan.Desember)
 
         Return True
 
