@@ -511,6 +511,7 @@ Public Class FrmProsesMinutaSalinan
                 If MsgBox("Untuk proses minuta/salinan diatas 10 halaman, software talriNix Ms Word harus sudah diregistasi (full). Setelah dapat Serial Number silahkan proses registrasinya. Apakah ingin proses registrasi sekarang?", MsgBoxStyle.YesNo + MsgBoxStyle.Information, NamaAplikasi) = MsgBoxResult.Yes Then
                     Registrasi()
                 End If
+                Me.Close()
                 Exit Sub
             End If
 

@@ -27,6 +27,15 @@ Public Class ProsesTests
         Return doc.Shapes.Cast(Of Object)().Count(Function(s) Regex.IsMatch(s.ToString(), pattern))
     End Function
 
+    ''' <summary>A click as the user makes it: the box toggles, then its Click handler runs.</summary>
+    Private Shared Sub Klik(box As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    End Sub
+
+    Private Shared Function Halaman(n As Integer) As String
+        Return String.Join(ChrW(12), Enumerable.Range(1, n).Select(Function(i) "halaman " & i))
+    End Function
+
     <Fact>
     Public Sub ProsesSalinanFinishesTheDeed()
         Host.Run(Sub()
@@ -45,6 +54,111 @@ Public Class ProsesTests
                          Assert.InRange(Shapes(doc, $"^TextBox p{p} at \(347.5, 792\) .* text ""{p}"""), 1, 2)
                      Next
                      Assert.Equal(0, Shapes(doc, "p4 "))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SimpanSettingChecksTheRequiredTextsThenWritesTheIni()
+        Host.Run(Sub()
+                     Host.Keep(Sub()
+                                   Akta(Baris(10))
+                                   FungsiF9()
+                                   Dim f As FrmProsesMinutaSalinan = Application.OpenForms.OfType(Of FrmProsesMinutaSalinan)().Single()
+                                   f.TxtSudut.Text = "x"
+                                   Assert.Equal({"Inputan sudut harus berupa angka"}, Host.Answer("OK", Sub() f.CmdSimpan.PerformClick()))
+                                   f.TxtSudut.Text = "4"
+                                   f.TxtNotaris.Text = ""
+                                   Assert.Equal({"Inputan nama notaris wajib diisi"}, Host.Answer("OK", Sub() f.CmdSimpan.PerformClick()))
+                                   Assert.DoesNotContain("SudutGaris=4", IO.File.ReadAllText(INIFileName))
+                                   f.TxtNotaris.Text = "Budi Santoso, S.H." : f.TxtKet.Text = "Notaris di Jakarta"
+                                   Klik(f.ChkBiru)
+                                   Klik(f.ChkPosNoHalAtas)
+                                   Assert.Equal({"Setting sudah berhasil disimpan"}, Host.Answer("OK", Sub() f.CmdSimpan.PerformClick()))
+                                   Dim ini As String = IO.File.ReadAllText(INIFileName)
+                                   For Each kv In {"Nama=Budi Santoso, S.H.", "Layanan=Notaris di Jakarta", "SudutGaris=4", "WarnaGarisPinggir=2", "PosisiNomorHalaman=1"}
+                                       Assert.Contains(kv, ini)
+                                   Next
+                               End Sub)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MinutaNumbersTopFromPage2AddsTheNameBlockAndPadsToEightPages()
+        Host.Run(Sub()
+                     Dim doc = Akta(Halaman(5))
+                     Proses(Sub(f)
+                                Klik(f.ChkMinuta)
+                                Assert.True(f.ChkPosNoHalTanpa.Checked)
+                                Klik(f.ChkPosNoHalAtas)
+                                Assert.False(f.ChkPosNoHalTanpa.Checked)
+                                Klik(f.ChkHitam)
+                                Assert.False(f.ChkMerah.Checked)
+                                f.ChkTampilNamaNotaris.Checked = True
+                                Klik(f.ChkModel1)
+                                Assert.False(f.ChkModel2.Checked)
+                                f.TxtNotaris.Text = "Budi Santoso, S.H." : f.TxtKet.Text = "Notaris di Jakarta"
+                            End Sub)
+                     Assert.Equal(8, doc.Application.Selection.Information(Word.WdInformation.wdNumberOfPagesInDocument))
+                     Assert.Contains(vbCr & "Budi Santoso, S.H." & vbCr & "Notaris di Jakarta", doc.Content.Text)
+                     Assert.Equal(0, Shapes(doc, "^TextBox p1 "))
+                     For p As Integer = 2 To 5
+                         ' Minuta adds one more number after the name block, on the last page.
+                         Assert.Equal(If(p = 5, 2, 1), Shapes(doc, $"^TextBox p{p} at \(347.5, 25\) .* text ""{p}"""))
+                         Assert.InRange(Shapes(doc, $"^Line p{p} .* line #000000$"), 2, 3)
+                     Next
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NameBlockIsLeftOutWhenTheDeedEndsBelowLine24()
+        Host.Run(Sub()
+                     Dim doc = Akta(Baris(30))
+                     Proses(Sub(f)
+                                Klik(f.ChkPPAT)
+                                f.ChkTampilNamaNotaris.Checked = True
+                                f.TxtNotaris.Text = "Budi Santoso, S.H."
+                            End Sub)
+                     Assert.DoesNotContain("Budi Santoso", doc.Content.Text)
+                     Assert.Equal(4, doc.Application.Selection.Information(Word.WdInformation.wdNumberOfPagesInDocument))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StampAndEachCapChoiceGoOnTheirPages()
+        Host.Run(Sub()
+                     Dim cap As Func(Of Integer, Action(Of FrmProsesMinutaSalinan), Word.Document) =
+                         Function(choice, more)
+                             Dim doc = Akta(Halaman(4))
+                             Proses(Sub(f)
+                                        f.ChkCap.Checked = True
+                                        f.CmbPosisiCap.SelectedIndex = choice
+                                        more?.Invoke(f)
+                                    End Sub)
+                             Return doc
+                         End Function
+                     Dim pages = Function(doc As Word.Document, picture As String) String.Join(",", doc.Shapes.Cast(Of Object)().Select(Function(s) s.ToString()).Where(Function(s) s.Contains(picture)).Select(Function(s) s.Split(" "c)(1)))
+                     Dim d = cap(0, Sub(f) f.ChkStempel.Checked = True)
+                     Assert.Equal("p4", pages(d, "talrinix-stempel.jpg"))
+                     Assert.Equal("p4,p4", pages(d, "talrinix-cap.jpg"))
+                     Assert.Equal("p1,p4", pages(cap(0, Nothing), "talrinix-cap.jpg"))
+                     ' The middle of 4 pages is page 2, and an even middle also caps the page after it.
+                     Assert.Equal("p2,p3", pages(cap(1, Nothing), "talrinix-cap.jpg"))
+                     ' One cap per numbered page; the closing line numbers the last page once more.
+                     Assert.Equal("p1,p2,p3,p4,p4", pages(cap(2, Nothing), "talrinix-cap.jpg"))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MoreThanTenPagesAskForRegistrationAndLeaveTheDeed()
+        Host.Run(Sub()
+                     Dim doc = Akta(Halaman(11))
+                     Dim texts = Proses(Sub(f)
+                                        End Sub, "Yes")
+                     Assert.StartsWith("Untuk proses minuta/salinan diatas 10 halaman", texts.Single())
+                     Assert.True(PumpUntil(Function() Application.OpenForms.OfType(Of FrmRegistrasi)().Any()))
+                     Application.OpenForms.OfType(Of FrmRegistrasi)().Single().Close()
+                     Assert.Equal(0, doc.Shapes.Count)
+                     Assert.Equal(72.0F, doc.PageSetup.LeftMargin)
                  End Sub)
     End Sub
 

@@ -2,27 +2,10 @@ Imports lorraLor
 
 Public Class SettingTests
 
-    ''' <summary>Runs body and puts Cfg, the ini and the forms back as they were, for the other tests.</summary>
-    Private Sub Keep(body As Action)
-        Host.Start()
-        Dim cfgWas As CfgApp = Cfg
-        Dim iniWas As String = IO.File.ReadAllText(INIFileName)
-        Try
-            body()
-        Finally
-            Cfg = cfgWas
-            SudahInit = True
-            IO.File.WriteAllText(INIFileName, iniWas)
-            For Each f As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) TypeOf x Is FrmSettingAkta OrElse TypeOf x Is FrmSetting OrElse TypeOf x Is FrmUtility).ToList()
-                f.Close()
-            Next
-        End Try
-    End Sub
-
     <Fact>
     Public Sub ProsesAppliesPaperMarginsFontAndOptionsToTheDocumentWithoutSaving()
         Host.Run(Sub()
-                     Keep(Sub()
+                     Host.Keep(Sub()
                               Dim app As Microsoft.Office.Interop.Word.Application = Host.Start()
                               Dim doc As Microsoft.Office.Interop.Word.Document = Host.Open("Satu" & vbLf & vbLf & "Dua" & vbLf & vbLf & "Tiga")
                               Dim ini As String = IO.File.ReadAllText(INIFileName)
@@ -53,7 +36,7 @@ Public Class SettingTests
     <Fact>
     Public Sub SimpanSettingWritesTheIniAndTheFormShowsItAfterANewStart()
         Host.Run(Sub()
-                     Keep(Sub()
+                     Host.Keep(Sub()
                               FungsiF2()
                               Dim f As FrmSettingAkta = Application.OpenForms.OfType(Of FrmSettingAkta)().Single()
                               f.CmbJenisKertas.SelectedIndex = 1
@@ -86,7 +69,7 @@ Public Class SettingTests
     <Fact>
     Public Sub SettingSimpanSavesOpsiHariAndBulanAndStopsAtTheFirstEmptyBox()
         Host.Run(Sub()
-                     Keep(Sub()
+                     Host.Keep(Sub()
                               FungsiF12()
                               Application.OpenForms.OfType(Of FrmUtility)().Single().Command2.PerformClick()
                               Dim f As FrmSetting = Application.OpenForms.OfType(Of FrmSetting)().Single()

@@ -60,6 +60,24 @@ Public Module Host
         Return _app
     End Function
 
+    ''' <summary>Runs body and puts Cfg, the ini and the forms back as they were, for the other tests.</summary>
+    Public Sub Keep(body As Action)
+        Start()
+        Dim cfgWas As lorraLor.CfgApp = lorraLor.Cfg
+        Dim iniWas As String = IO.File.ReadAllText(lorraLor.INIFileName)
+        Dim formsWas As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Try
+            body()
+        Finally
+            lorraLor.Cfg = cfgWas
+            lorraLor.SudahInit = True
+            IO.File.WriteAllText(lorraLor.INIFileName, iniWas)
+            For Each f As Form In Application.OpenForms.Cast(Of Form)().Except(formsWas).ToList()
+                f.Close()
+            Next
+        End Try
+    End Sub
+
     ''' <summary>Opens text as the active document (one paragraph a line).</summary>
     Public Function Open(text As String) As Word.Document
         Dim path As String = IO.Path.GetTempFileName()
