@@ -19,7 +19,7 @@ Public Class HostWindow
         _app = app
         _addIn = addIn
         Text = "Word (stand-in)"
-        Size = New Size(1260, 980)
+        Size = New Size(1260, 880)
         StartPosition = FormStartPosition.Manual
         Location = Point.Empty
 
