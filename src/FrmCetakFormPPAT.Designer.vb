@@ -167,7 +167,7 @@ Partial Class FrmCetakFormPPAT
         Me.LblStatus.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
         Me.LblStatus.MaximumSize = New System.Drawing.Size(450, 0)
         Me.LblStatus.Name = "LblStatus"
-        Me.LblStatus.Size = New System.Drawing.Size(349, 0)
+        Me.LblStatus.Size = New System.Drawing.Size(349, 40)
         Me.LblStatus.TabIndex = 12
         '
         'Panel1

@@ -60,13 +60,14 @@ Public Class FrmCetakFormPPAT
         Dim nilai As Single
         Try
             ' At either end of the default 0–100 range, or on an end-of-scroll event, the value
-            ' does not change, so nothing moves.
-            If e.NewValue = e.OldValue Then Exit Sub
+            ' does not change, so nothing moves. The bar's Value is still the old value here; Mono
+            ' gives e.OldValue as -1.
+            If e.NewValue = CmdGeserKananKiri.Value Then Exit Sub
 
             With Globals.ThisAddIn.Application
 
                 nilai = 1
-                If e.NewValue > e.OldValue Then
+                If e.NewValue > CmdGeserKananKiri.Value Then
                     If ChkCepat.Checked Then
                         nilai = 3
                     End If
@@ -94,10 +95,10 @@ Public Class FrmCetakFormPPAT
     Private Sub CmdGeserAtasBawah_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles CmdGeserAtasBawah.Scroll
         Dim nilai As Single
         Try
-            If e.NewValue = e.OldValue Then Exit Sub
+            If e.NewValue = CmdGeserAtasBawah.Value Then Exit Sub
             With Globals.ThisAddIn.Application
                 nilai = 1
-                If e.NewValue > e.OldValue Then
+                If e.NewValue > CmdGeserAtasBawah.Value Then
                     If ChkCepat.Checked Then
                         nilai = 3
                     End If

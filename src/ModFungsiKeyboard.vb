@@ -59,7 +59,8 @@ Module ModFungsiKeyboard
     End Sub
     Public Sub FungsiF10()
 
-        If (Not Application.OpenForms.OfType(Of FrmCetak)().Any()) Then
+        ' Mono keeps a form closed in its own Load (the page-count refusal) in OpenForms, disposed.
+        If (Not Application.OpenForms.OfType(Of FrmCetak)().Any(Function(f) Not f.IsDisposed)) Then
             Dim frmCetakBaru As New FrmCetak
             frmCetakBaru.Show()
         End If

@@ -565,7 +565,9 @@ Namespace Microsoft.Office.Interop.Word
         Public Property Percentage As Integer = 100
     End Class
 
-    ''' <summary>Word's built-in dialogs; only the print setup is used: it picks Word's active printer.</summary>
+    ''' <summary>Word's built-in dialogs; only the print setup is used: it picks Word's active printer, in a
+    ''' plain picker (Mono's PrintDialog offers nothing to pick when no printer is installed): the
+    ''' installed printers, or a name typed in.</summary>
     Public Class Dialog
         Private ReadOnly _app As Application
         Public Property Printer As String
@@ -575,10 +577,18 @@ Namespace Microsoft.Office.Interop.Word
             Printer = app.ActivePrinter
         End Sub
         Public Function Show(Optional TimeOut As Object = Nothing) As Integer
-            Using dlg As New System.Windows.Forms.PrintDialog
-                dlg.PrinterSettings.PrinterName = _app.ActivePrinter
-                If dlg.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return 0
-                _app.ActivePrinter = dlg.PrinterSettings.PrinterName
+            Using dlg As New Form With {.Text = "Print Setup", .ClientSize = New Size(330, 70), .FormBorderStyle = FormBorderStyle.FixedDialog, .StartPosition = FormStartPosition.CenterScreen, .TopMost = True}
+                Dim names As New ComboBox With {.Bounds = New Rectangle(10, 10, 310, 21), .Text = _app.ActivePrinter}
+                For Each name As String In System.Drawing.Printing.PrinterSettings.InstalledPrinters
+                    names.Items.Add(name)
+                Next
+                Dim ok As New Button With {.Text = "OK", .Bounds = New Rectangle(160, 40, 75, 23), .DialogResult = DialogResult.OK}
+                Dim cancel As New Button With {.Text = "Cancel", .Bounds = New Rectangle(245, 40, 75, 23), .DialogResult = DialogResult.Cancel}
+                dlg.Controls.AddRange({names, ok, cancel})
+                dlg.AcceptButton = ok
+                dlg.CancelButton = cancel
+                If dlg.ShowDialog() <> DialogResult.OK Then Return 0
+                _app.ActivePrinter = names.Text
                 Printer = _app.ActivePrinter
                 Return -1
             End Using
