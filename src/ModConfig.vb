@@ -211,8 +211,9 @@ L0:
 
 
     ''' <summary>
-    ''' Reads every section of talriNix.ini from a fixed folder into Cfg. Returns False when the file
-    ''' is missing, or after showing the failing step when reading raises an error.
+    ''' Reads every section of talriNix.ini from a fixed folder into Cfg, and the SMTP settings of its
+    ''' [Email] section into the Mail* fields (their present values are the defaults). Returns False
+    ''' when the file is missing, or after showing the failing step when reading raises an error.
     ''' </summary>
     Public Function LoadConfig(Optional ByVal TampilkanPesan As Boolean = True) As Boolean
         '==========================================
@@ -356,6 +357,12 @@ L0:
         Cfg.Bulan.Oktober = LIni.GetKeyValue("Bulan", "Oktober", "Oktober")
         Cfg.Bulan.Nopember = LIni.GetKeyValue("Bulan", "Nopember", "Nopember")
         Cfg.Bulan.Desember = LIni.GetKeyValue("Bulan", "Desember", "Desember")
+
+        I = 12
+        MailSMTPServer = LIni.GetKeyValue("Email", "MailSMTPServer", MailSMTPServer)
+        MailSMTPPort = LIni.GetKeyValue("Email", "MailSMTPPort", MailSMTPPort)
+        MailSMTPEnableSsl = LIni.GetKeyValue("Email", "MailSMTPEnableSsl", MailSMTPEnableSsl)
+        MailSMTPUseDefaultCredentials = LIni.GetKeyValue("Email", "MailSMTPUseDefaultCredentials", MailSMTPUseDefaultCredentials)
 
         Return True
 
