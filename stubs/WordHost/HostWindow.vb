@@ -95,6 +95,9 @@ Public Class HostWindow
     Private Sub OnRibbonClick(control As RibbonControl)
         Try
             control.PerformClick()
+        Catch ex As Exception
+            ' An add-in's unhandled error is reported, as Office does, and Word goes on.
+            MessageBox.Show(ex.Message, control.Label, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
             RefreshPanes()
         End Try
