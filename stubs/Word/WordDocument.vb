@@ -419,7 +419,7 @@ Namespace Microsoft.Office.Interop.Word
         ''' <summary>The position in line k nearest to x points from the left margin.</summary>
         Friend Function PosAtX(k As Integer, x As Single) As Integer
             Dim line As LayoutLine = LayoutLines()(k)
-            Dim last As Integer = If(k = LayoutLines().Count - 1 OrElse Main.Chars(line.End - 1).Ch = vbCr OrElse Main.Chars(line.End - 1).Ch = ChrW(12), line.End - 1, line.End - 1)
+            Dim last As Integer = line.End - 1
             Dim cx As Single = line.Offset
             For p As Integer = line.Start To last - 1
                 Dim w As Single = Main.Chars(p).Width
