@@ -745,8 +745,8 @@ Namespace Microsoft.Office.Interop.Word
             Dim found As Boolean = False
             Dim cmp As StringComparison = If(MatchCase, StringComparison.Ordinal, StringComparison.OrdinalIgnoreCase)
             Dim p As Integer = If(all, 0, _sel.End)
+            Dim hay As String = story.Text(0, story.Length)
             Do
-                Dim hay As String = story.Text(0, story.Length)
                 Dim i As Integer = hay.IndexOf(Text, p, cmp)
                 If i < 0 Then Exit Do
                 If Format AndAlso Font.Size > 0 AndAlso Not SizeMatches(story, i) Then
@@ -759,6 +759,7 @@ Namespace Microsoft.Office.Interop.Word
                     Return True
                 End If
                 story.Doc.Edit(story, i, i + Text.Length, Replacement.Text, story.Chars(i).Font)
+                hay = hay.Remove(i, Text.Length).Insert(i, Replacement.Text)
                 p = i + Replacement.Text.Length
                 If Not all Then Exit Do
             Loop

@@ -162,19 +162,30 @@ Namespace Microsoft.Office.Interop.Word
         End Sub
     End Class
 
-    Public Class LineFormat
-        Private ReadOnly _list As List(Of Shape)
+    ''' <summary>A format of the shapes of a range: what is set applies to each of them.</summary>
+    Public MustInherit Class ShapeFormat
+        Friend ReadOnly _list As List(Of Shape)
         Friend Sub New(list As List(Of Shape))
             _list = list
+        End Sub
+        Friend Sub Apply(setter As Action(Of Shape))
+            For Each s As Shape In _list
+                setter(s)
+            Next
+        End Sub
+    End Class
+
+    Public Class LineFormat
+        Inherits ShapeFormat
+        Friend Sub New(list As List(Of Shape))
+            MyBase.New(list)
         End Sub
         Public Property Visible As Integer
             Get
                 Return If(_list.Count > 0, _list(0).LineVisible, 0)
             End Get
             Set(value As Integer)
-                For Each s As Shape In _list
-                    s.LineVisible = value
-                Next
+                Apply(Sub(s) s.LineVisible = value)
             End Set
         End Property
         Public Property Weight As Single
@@ -182,9 +193,7 @@ Namespace Microsoft.Office.Interop.Word
                 Return If(_list.Count > 0, _list(0).LineWeight, 0)
             End Get
             Set(value As Single)
-                For Each s As Shape In _list
-                    s.LineWeight = value
-                Next
+                Apply(Sub(s) s.LineWeight = value)
             End Set
         End Property
         Public ReadOnly Property ForeColor As ColorFormat
@@ -198,58 +207,50 @@ Namespace Microsoft.Office.Interop.Word
     End Class
 
     Public Class ColorFormat
-        Private ReadOnly _list As List(Of Shape)
+        Inherits ShapeFormat
         Friend Sub New(list As List(Of Shape))
-            _list = list
+            MyBase.New(list)
         End Sub
         Public Property RGB As Integer
             Get
                 Return If(_list.Count > 0, _list(0).LineColor, 0)
             End Get
             Set(value As Integer)
-                For Each s As Shape In _list
-                    s.LineColor = value
-                Next
+                Apply(Sub(s) s.LineColor = value)
             End Set
         End Property
     End Class
 
     Public Class FillFormat
-        Private ReadOnly _list As List(Of Shape)
+        Inherits ShapeFormat
         Friend Sub New(list As List(Of Shape))
-            _list = list
+            MyBase.New(list)
         End Sub
         Public Property Visible As Integer
             Get
                 Return If(_list.Count > 0, _list(0).FillVisible, 0)
             End Get
             Set(value As Integer)
-                For Each s As Shape In _list
-                    s.FillVisible = value
-                Next
+                Apply(Sub(s) s.FillVisible = value)
             End Set
         End Property
         Public Property Transparency As Single
         Public Sub Solid()
-            For Each s As Shape In _list
-                s.FillVisible = -1
-            Next
+            Apply(Sub(s) s.FillVisible = -1)
         End Sub
     End Class
 
     Public Class PictureFormat
-        Private ReadOnly _list As List(Of Shape)
+        Inherits ShapeFormat
         Friend Sub New(list As List(Of Shape))
-            _list = list
+            MyBase.New(list)
         End Sub
         Public Property Brightness As Single
             Get
                 Return If(_list.Count > 0, _list(0).Brightness, 0.5F)
             End Get
             Set(value As Single)
-                For Each s As Shape In _list
-                    s.Brightness = value
-                Next
+                Apply(Sub(s) s.Brightness = value)
             End Set
         End Property
     End Class
