@@ -1244,11 +1244,11 @@ Public Class FrmProsesMinutaSalinan
             xPro = 4
             If BatasI <> 12 Then 'selain xp office 2007
                 xApps.Selection.ShapeRange.Select()
-                xApps.Selection.Collapse()
             End If
 
             xApps.Selection.ShapeRange.Fill.Visible = False
             xApps.Selection.ShapeRange.Line.Visible = False
+            If BatasI <> 12 Then xApps.Selection.Collapse()
             xApps = Nothing
 
         Catch ex As Exception

@@ -196,8 +196,9 @@ Module ModGarisBaris
             End If
 
             step1 = 2
-            UkuranHuruf = Cfg.Akta.UkuranGarisDatar.Replace(",", ".")
-            ' Commas become dots before conversion. Sizes above 20 fall back to 12.5.
+            UkuranHuruf = Val(Cfg.Akta.UkuranGarisDatar.Replace(",", "."))
+            ' Commas become dots before Val, which reads a dot in any culture, as HapusGarisDatar_Cara2
+            ' does. Sizes above 20 fall back to 12.5.
             If UkuranHuruf > 20! Then UkuranHuruf = 12.5!
 
             Dim barisawal As Long

@@ -62,21 +62,32 @@ Public Class GarisTests
                      Assert.Equal("Dua", Para(doc, 3))
                      Assert.Equal("TigaEmpat", Para(doc, 4))
                      Assert.Equal("Proses garis selesai...", doc.Application.StatusBar)
+                     ' The pass goes on past an empty line.
+                     doc = Host.Open("AKTA HIBAH" & vbLf & "Nomor : 3" & vbLf & vbLf & "Pada hari ini, Senin." & vbLf & "Tuan BUDI.")
+                     GarisDatarSemuaHal_Cara2()
+                     Assert.StartsWith("Pada hari ini, Senin.--", Para(doc, 4))
+                     Assert.StartsWith("Tuan BUDI.--", Para(doc, 5))
                  End Sub)
     End Sub
 
     <Fact>
     Public Sub HapusGarisRemovesDashesOfTheDashSizeBordersAndShapesButKeepsHyphens()
         Host.Run(Sub()
-                     Dim doc = Host.Open("hak-milik" & vbLf & "Dua")
-                     doc.Range(0, 0).Select()
-                     FungsiF7()
-                     doc.Content.Borders(Word.WdBorderType.wdBorderLeft).LineStyle = Word.WdLineStyle.wdLineStyleSingle
-                     doc.Shapes.AddLine(10, 10, 80, 7)
-                     FungsiF8()
-                     Assert.Equal("hak-milik", Para(doc, 1))
-                     Assert.Equal(Word.WdLineStyle.wdLineStyleNone, doc.Paragraphs(2).Range.Borders(Word.WdBorderType.wdBorderLeft).LineStyle)
-                     Assert.Equal(0, doc.Shapes.Count)
+                     Host.Keep(Sub()
+                                   ' One of Setting Akta's sizes, with the decimal comma of the users' culture.
+                                   Cfg.Akta.UkuranGarisDatar = "13,5"
+                                   Dim doc = Host.Open("Nomor : 2-5" & vbLf & "Dua")
+                                   doc.Range(0, 0).Select()
+                                   FungsiF7()
+                                   ' 451 pt less 11 characters of 7.2 pt holds 45 dashes of 8.1 pt.
+                                   Assert.Equal("Nomor : 2-5" & New String("-"c, 45), Para(doc, 1))
+                                   doc.Content.Borders(Word.WdBorderType.wdBorderLeft).LineStyle = Word.WdLineStyle.wdLineStyleSingle
+                                   doc.Shapes.AddLine(10, 10, 80, 7)
+                                   FungsiF8()
+                                   Assert.Equal("Nomor : 2-5", Para(doc, 1))
+                                   Assert.Equal(Word.WdLineStyle.wdLineStyleNone, doc.Paragraphs(2).Range.Borders(Word.WdBorderType.wdBorderLeft).LineStyle)
+                                   Assert.Equal(0, doc.Shapes.Count)
+                               End Sub)
                  End Sub)
     End Sub
 

@@ -119,6 +119,11 @@ Public Class ProsesTests
                                 f.TxtNotaris.Text = "Budi Santoso, S.H."
                             End Sub)
                      Assert.DoesNotContain("Budi Santoso", doc.Content.Text)
+                     Dim lines = doc.LayoutLines()
+                     ' The border runs down to the deed's last text line; the empty line after it is left out.
+                     Dim last As Integer = lines.FindLastIndex(Function(l) doc.Range(l.Start, l.End).Text.Trim(ChrW(13), ChrW(12)) <> "")
+                     Assert.True(lines(last).LeftBorder)
+                     Assert.False(lines(last + 1).LeftBorder)
                      Assert.Equal(4, doc.Application.Selection.Information(Word.WdInformation.wdNumberOfPagesInDocument))
                  End Sub)
     End Sub
@@ -134,6 +139,8 @@ Public Class ProsesTests
                                         f.CmbPosisiCap.SelectedIndex = choice
                                         more?.Invoke(f)
                                     End Sub)
+                             ' Every cap box, whichever option places it, is without fill and outline.
+                             Assert.All(doc.Shapes.Cast(Of Object)().Select(Function(s) s.ToString()).Where(Function(s) s.Contains("talrinix-cap.jpg")), Sub(s) Assert.Contains(" hidden", s))
                              Return doc
                          End Function
                      Dim pages = Function(doc As Word.Document, picture As String) String.Join(",", doc.Shapes.Cast(Of Object)().Select(Function(s) s.ToString()).Where(Function(s) s.Contains(picture)).Select(Function(s) s.Split(" "c)(1)))
@@ -144,7 +151,11 @@ Public Class ProsesTests
                      ' The middle of 4 pages is page 2, and an even middle also caps the page after it.
                      Assert.Equal("p2,p3", pages(cap(1, Nothing), "talrinix-cap.jpg"))
                      ' One cap per numbered page; the closing line numbers the last page once more.
-                     Assert.Equal("p1,p2,p3,p4,p4", pages(cap(2, Nothing), "talrinix-cap.jpg"))
+                     d = cap(2, Nothing)
+                     Assert.Equal("p1,p2,p3,p4,p4", pages(d, "talrinix-cap.jpg"))
+                     ' The numbers go into their boxes, and the deed's text is untouched.
+                     Assert.Equal(5, Shapes(d, "^TextBox p\d at \(347.5, 792\) .* text ""\d"""))
+                     Assert.StartsWith("AKTA JUAL BELI" & vbCr & "Nomor 12" & vbCr & "halaman 1" & ChrW(12) & "halaman 2", d.Content.Text)
                  End Sub)
     End Sub
 

@@ -290,9 +290,12 @@ Namespace Microsoft.Office.Interop.Word
                 Return Story Is Doc.Main
             End Get
         End Property
-        ''' <summary>The line of the active end, End, which closes the line of the character before it.</summary>
+        ''' <summary>The line of the active end, End, as in Word: a position right after a paragraph mark
+        ''' or page break is the start of the next line; one at a line wrap inside a paragraph counts as
+        ''' the end of the line above.</summary>
         Private Function ActiveLine() As Integer
-            Return If(_end > _start, Doc.LineIndexOf(_end - 1), LineAt(_end))
+            Dim last As Char = If(_end > _start, Story.Chars(_end - 1).Ch, vbCr)
+            Return If(last = vbCr OrElse last = ChrW(12), LineAt(_end), Doc.LineIndexOf(_end - 1))
         End Function
         Private Function LineEnd(k As Integer) As Integer
             Dim line As LayoutLine = Doc.LayoutLines()(k)

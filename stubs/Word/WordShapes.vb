@@ -62,8 +62,14 @@ Namespace Microsoft.Office.Interop.Word
                 Return New LineFormat(New List(Of Shape) From {Me})
             End Get
         End Property
+        ''' <summary>With a text box selected, what is typed (and its font and paragraph format) goes
+        ''' into the box, after its text, as in Word.</summary>
         Public Sub [Select](Optional Replace As Object = Nothing)
-            Doc.Selection.Place(Doc.Main, Anchor, Anchor)
+            If IsTextBox Then
+                Doc.Selection.Place(Story, Story.Length - 1, Story.Length - 1)
+            Else
+                Doc.Selection.Place(Doc.Main, Anchor, Anchor)
+            End If
             Doc.Selection.SelectShapes(New List(Of Shape) From {Me})
         End Sub
         Public ReadOnly Property Page As Integer
