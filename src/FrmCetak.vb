@@ -21,7 +21,7 @@ Public Class FrmCetak
             End If
 
             WKe = 2
-            If Not InitApp(True) Then Me.Close()
+            If Not InitApp(True) Then Me.Close() : Exit Sub
             WKe = 3
             Me.Text = ModConfig.GetJudul("Cetak Minuta/Salinan Akta", True)
             Me.Icon = ModConfig.FrmUtamaX.Icon
@@ -337,8 +337,7 @@ Public Class FrmCetak
     End Sub
 
     Private Sub CmdSimpanSetting_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSimpanSetting.Click
-        Call SimpanSettingCetak()
-        LblStatus.Text = "Simpan setting berhasil"
+        If SimpanSettingCetak() Then LblStatus.Text = "Simpan setting berhasil"
     End Sub
 
     Function SimpanSettingCetak(Optional ByVal SekalianKeFile As Boolean = True) As Boolean
@@ -352,7 +351,7 @@ Public Class FrmCetak
             ' When False, only the in-memory Cfg is updated and nothing is written by
             ' SimpanConfigCetak.
             If SekalianKeFile Then
-                Call SimpanConfigCetak()
+                If Not SimpanConfigCetak() Then Return Hasil
             End If
             Hasil = True
         Catch ex As Exception

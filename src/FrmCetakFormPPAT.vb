@@ -7,6 +7,7 @@ Public Class FrmCetakFormPPAT
             step_error = 1
             If ModConfig.InitApp(True) = False Then
                 Me.Close()
+                Exit Sub
             End If
 
             step_error = 2
@@ -171,8 +172,9 @@ Public Class FrmCetakFormPPAT
                 End With
 
                 step_error = 4
-                ' With Background, PrintOut can return while Word is still spooling.
-                .PrintOut(Background:=True)
+                ' Without Background, PrintOut returns only after Word has spooled the job, so the
+                ' brightness below is not restored while the form image could still print.
+                .PrintOut(Background:=False)
 
                 step_error = 5
                 ' This sets brightness back to Word's normal 0.5 so the form image shows again on
@@ -211,8 +213,11 @@ Public Class FrmCetakFormPPAT
 
             End With
         Catch ex As Exception
-            ' step_error tells which printing stage failed.
+            ' step_error tells which printing stage failed. A failed PrintOut still gets the form
+            ' image back on screen, and the hidden form is shown again.
+            If step_error = 4 Then Globals.ThisAddIn.Application.Selection.ShapeRange.PictureFormat.Brightness = CSng(0.5)
             MsgBox("CmdCetak_Click step " & step_error & " : " & ex.Message, MsgBoxStyle.Information, ModConfig.NamaAplikasi)
+            Me.Show()
         End Try
     End Sub
 

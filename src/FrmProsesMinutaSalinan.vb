@@ -18,7 +18,7 @@ Public Class FrmProsesMinutaSalinan
 
             'Inisialisasi Application
             xPro = 1
-            If InitApp(True) = False Then Me.Close()
+            If InitApp(True) = False Then Me.Close() : Exit Sub
 
             'Inisialisasi Variable Form
             xPro = 2
@@ -638,12 +638,9 @@ Public Class FrmProsesMinutaSalinan
 
             'Menampilkan Nilai Asal dan Setting Akta
             xPro = 1
-            ' These two spin boxes show the stamp offsets loaded in Form_Load, but here they are
-            ' overwritten with the deed margins from Cfg.Akta, and the page margins below are read
-            ' back from them. ProsesStempel runs later in the same pass and places the stamp at
-            ' these deed margins, not at the saved stamp offsets.
-            TxtBatasKiri.Text = Val(Cfg.Akta.BatasKiri)
-            TxtBatasAtas.Text = Val(Cfg.Akta.BatasAtas)
+            ' The page margins below are the deed margins from Cfg.Akta, read with a comma as the
+            ' decimal point as Setting Akta does. The two spin boxes keep the stamp offsets, which
+            ' ProsesStempel uses later in the same pass.
 
             xPro = 4
             With xApps.ActiveDocument.PageSetup
@@ -652,8 +649,8 @@ Public Class FrmProsesMinutaSalinan
                 .Orientation = Word.WdOrientation.wdOrientPortrait  'potrait
                 ' CentimetersToPoints multiplies by about 28.35, so a 4 cm margin becomes about
                 ' 113.4 pt. The header and footer distances of 1.27 cm come to 36 pt.
-                .TopMargin = .Application.CentimetersToPoints(TxtBatasAtas.Text)
-                .LeftMargin = .Application.CentimetersToPoints(TxtBatasKiri.Text)
+                .TopMargin = .Application.CentimetersToPoints(Val(Cfg.Akta.BatasAtas.Replace(",", ".")))
+                .LeftMargin = .Application.CentimetersToPoints(Val(Cfg.Akta.BatasKiri.Replace(",", ".")))
                 .Gutter = .Application.CentimetersToPoints(0)
                 .HeaderDistance = .Application.CentimetersToPoints(1.27)
                 .FooterDistance = .Application.CentimetersToPoints(1.27)
@@ -835,8 +832,8 @@ Public Class FrmProsesMinutaSalinan
 
             'menampilkan nama notaris, kalimat penutup dan meterai di halaman terakhir
             xPro = 8
-            ' The limit here is "below 24", while CmdProses prompts only above 24.
-            If NamaNotaris < 24 AndAlso ChkTampilNamaNotaris.Checked = True Then
+            ' The name block is typed up to line 24; above it, it is left out, as CmdProses warns.
+            If NamaNotaris <= 24 AndAlso ChkTampilNamaNotaris.Checked = True Then
                 If ChkModel1.Checked = True Then NamaNotarisModel1() Else NamaNotarisModel2()
             End If
 
@@ -869,12 +866,12 @@ Public Class FrmProsesMinutaSalinan
             'jika keterangan notaris tidak ditampilkan
             If ChkTampilNamaNotaris.Checked = False Then k = 0
             'jika baris terakhir akta melebihi 24 baris, lupakan nama notaris
-            If NamaNotaris >= 24 Then k = 0
+            If NamaNotaris > 24 Then k = 0
             'mulai
             PlusBaris = PlusBaris + 1 + k
             ' PlusBaris now counts the inserted breaks, plus one line, plus the k lines of the name
             ' block. k stays 7 (Model 1) or 5 (Model 2) only when the name is shown and the last
-            ' line is below 24; otherwise it is 0. Example: two breaks with Model 1 and the name
+            ' line is 24 or less; otherwise it is 0. Example: two breaks with Model 1 and the name
             ' shown give 2 + 1 + 7 = 10 lines up; with the name hidden the result is 3. The cursor
             ' lands where the closing slanted line is drawn below.
             xApps.Selection.MoveUp(unit:=Word.WdUnits.wdLine, Count:=PlusBaris)
@@ -1001,7 +998,7 @@ Public Class FrmProsesMinutaSalinan
             'mendapatkan batas kiri dan atas
             xPro = 1
             ' Example: 3 cm becomes about 85 pt, rounded to an Integer. These spin boxes hold the
-            ' deed margins written by SettingHalamanAkta earlier in the same run.
+            ' stamp offsets loaded in Form_Load or typed by the user.
             xBatasKiri = xApps.Application.CentimetersToPoints(CSng(TxtBatasKiri.Value))
             xBatasAtas = xApps.Application.CentimetersToPoints(CSng(TxtBatasAtas.Value))
 

@@ -4,7 +4,7 @@ Public Class FrmRegistrasi
         Dim mStep As Integer = 0
         Try
             mStep = 1
-            If Not InitApp(True) Then Me.Close()
+            If Not InitApp(True) Then Me.Close() : Exit Sub
 
             mStep = 2
             Me.Text = GetJudul("Registrasi", True)

@@ -12,6 +12,7 @@ Public Class FrmSetting
             release = 1
             If Not InitApp(True) Then
                 Me.Close()
+                Exit Sub
             End If
 
             release = 2

@@ -13,7 +13,7 @@ Partial Public Class FrmSettingAkta
         Try
             stp = 1
             ' Close does not leave this handler, so the remaining steps still run.
-            If Not InitApp(True) Then Me.Close()
+            If Not InitApp(True) Then Me.Close() : Exit Sub
 
             stp = 2
             Me.Icon = FrmUtamaX.Icon

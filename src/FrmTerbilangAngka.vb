@@ -5,7 +5,7 @@ Public Class FrmTerbilangAngka
         Try
             '1.init app
             IkutSimbol = 1
-            If InitApp(True) = False Then : Me.Close() : End If
+            If InitApp(True) = False Then : Me.Close() : Exit Sub : End If
 
             '--Init Form--------------------------------------------------------------------
             '2.icon

@@ -7,6 +7,7 @@ Public Class FrmTerbilangTgl
             tStep = 1
             If InitApp(True) = False Then
                 Me.Close()
+                Exit Sub
             End If
 
             tStep = 2

@@ -140,6 +140,9 @@ Public Module ModEmail
             Catch ex As Exception
                 .IsError = True
                 .ErrMessage = "SendEmail | Step - " & I & " | " & ex.Message
+            Finally
+                ' Disposing the attachments closes their files, sent or not.
+                If MailMsg IsNot Nothing Then MailMsg.Attachments.Dispose()
             End Try
         End With
         Return R

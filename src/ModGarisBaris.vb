@@ -49,9 +49,11 @@ Module ModGarisBaris
                             myApp.Selection.Range.ListFormat.RemoveNumbers(Word.WdNumberType.wdNumberParagraph)
                             step1 = 10
                             With myApp.Selection.ParagraphFormat
-                                ' Keeping the original left indent leaves the split-off lines
-                                ' where they were.
+                                ' Keeping the original left indent, with no first-line indent,
+                                ' leaves the split-off lines where they were, so they are not
+                                ' split again.
                                 .LeftIndent = l
+                                .FirstLineIndent = 0
                                 .SpaceBeforeAuto = 0
                                 .SpaceAfterAuto = 0
                             End With

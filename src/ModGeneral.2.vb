@@ -190,7 +190,7 @@ Module ModTerbilang
     ''' Builds "tanggal" with the date in words and as dd-MM-yyyy, one part in brackets. With
     ''' TambahkanNamaHari the day name is put in front.
     ''' </summary>
-    Public Function TerbilangTgl(ByVal StrTgl As String, ByVal StrHasil As String, Optional ByVal PosisiUraianSebelumTgl As Boolean = True, Optional ByVal TambahkanNamaHari As Boolean = True, Optional ByVal TambahKataTahun As Boolean = True) As Boolean
+    Public Function TerbilangTgl(ByVal StrTgl As String, ByRef StrHasil As String, Optional ByVal PosisiUraianSebelumTgl As Boolean = True, Optional ByVal TambahkanNamaHari As Boolean = True, Optional ByVal TambahKataTahun As Boolean = True) As Boolean
         Dim intTahap As Integer
         Dim bRet As Boolean
         Dim Teks As String, strAntara As String

@@ -12,6 +12,7 @@ System.EventArgs) Handles MyBase.Load
             strTmp = 1
             If Not InitApp(True) Then
                 Me.Close()
+                Exit Sub
             End If
             strTmp = 2 : Me.Text = CStr(GetJudul("Utility", True))
             Me.Icon = ModConfig.FrmUtamaX.Icon

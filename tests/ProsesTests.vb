@@ -110,9 +110,18 @@ Public Class ProsesTests
     End Sub
 
     <Fact>
-    Public Sub NameBlockIsLeftOutWhenTheDeedEndsBelowLine24()
+    Public Sub NameBlockIsTypedUpToLine24AndLeftOutBelow()
         Host.Run(Sub()
-                     Dim doc = Akta(Baris(30))
+                     ' Ending on line 24 asks nothing, and the name block is typed.
+                     Dim doc = Akta(Baris(21))
+                     Assert.Equal({"Proses minuta/salinan akta selesai. Mau cetak sekarang?"},
+                                  Proses(Sub(f)
+                                             f.ChkTampilTutupSalinan.Checked = False
+                                             f.ChkTampilNamaNotaris.Checked = True
+                                             f.TxtNotaris.Text = "Budi Santoso, S.H."
+                                         End Sub))
+                     Assert.Contains("Budi Santoso, S.H.", doc.Content.Text)
+                     doc = Akta(Baris(30))
                      Proses(Sub(f)
                                 Klik(f.ChkPPAT)
                                 f.ChkTampilNamaNotaris.Checked = True
@@ -125,6 +134,22 @@ Public Class ProsesTests
                      Assert.True(lines(last).LeftBorder)
                      Assert.False(lines(last + 1).LeftBorder)
                      Assert.Equal(4, doc.Application.Selection.Information(Word.WdInformation.wdNumberOfPagesInDocument))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CheckIndentSplitsAnIndentedParagraphOnceAfterItsFirstLine()
+        Host.Run(Sub()
+                     Dim words As String = String.Join(" ", Enumerable.Range(1, 40).Select(Function(i) "kata" & i))
+                     Dim doc = Akta(words)
+                     doc.Paragraphs(3).Range.ParagraphFormat.FirstLineIndent = 36
+                     Proses(Sub(f) Assert.True(f.ChkCheckIndent.Checked))
+                     Dim text As String = doc.Content.Text
+                     Dim part As String = text.Substring(text.IndexOf("kata1 "), text.IndexOf("kata40") - text.IndexOf("kata1 "))
+                     Assert.Equal(1, part.Count(Function(c) c = vbCr))
+                     Dim rest = doc.Paragraphs(4)
+                     Assert.EndsWith("kata40" & vbCr, rest.Range.Text)
+                     Assert.Equal(0.0F, rest.FirstLineIndent)
                  End Sub)
     End Sub
 
@@ -144,7 +169,13 @@ Public Class ProsesTests
                              Return doc
                          End Function
                      Dim pages = Function(doc As Word.Document, picture As String) String.Join(",", doc.Shapes.Cast(Of Object)().Select(Function(s) s.ToString()).Where(Function(s) s.Contains(picture)).Select(Function(s) s.Split(" "c)(1)))
-                     Dim d = cap(0, Sub(f) f.ChkStempel.Checked = True)
+                     Dim d As Word.Document = Nothing
+                     ' The deed margin is read with a decimal comma, as Setting Akta writes it.
+                     Host.Keep(Sub()
+                                   Cfg.Akta.BatasKiri = "6,5"
+                                   d = cap(0, Sub(f) f.ChkStempel.Checked = True)
+                               End Sub)
+                     Assert.Equal(d.Application.CentimetersToPoints(6.5), d.PageSetup.LeftMargin)
                      Assert.Equal("p4", pages(d, "talrinix-stempel.jpg"))
                      Assert.Equal("p4,p4", pages(d, "talrinix-cap.jpg"))
                      Assert.Equal("p1,p4", pages(cap(0, Nothing), "talrinix-cap.jpg"))

@@ -124,9 +124,12 @@ Public Class RegistrasiTests
                      closed.Start()
                      MailSMTPPort = CType(closed.LocalEndpoint, IPEndPoint).Port
                      closed.Stop()
-                     Dim refused As ClsResult = SendEmail("a@x.example", "", "J", "I")
+                     Dim lampiran As String = IO.Path.GetTempFileName()
+                     Dim refused As ClsResult = SendEmail("a@x.example", "", "J", "I", StrFileAttachment:=lampiran)
                      Assert.True(refused.IsError)
                      Assert.StartsWith("SendEmail | Step - 11 | ", refused.ErrMessage)
+                     ' The unsent mail's attachment is closed again.
+                     IO.File.Open(lampiran, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
                      Assert.Equal({4, 1}, {ParmCnt("a,b,,c"), ParmCnt("")})
                      Assert.Equal({"a", " b", ""}, {GetParm("a,  b", 1), GetParm("a,  b", 2), GetParm("a,  b", 3)})
                  End Sub)

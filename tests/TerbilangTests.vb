@@ -59,6 +59,10 @@ Public Class TerbilangTests
                      f.CmdProses.PerformClick()
                      Assert.Equal("Pada Senin, Tanggal 17-08-2026 (Tujuh Belas Agustus Tahun Dua Ribu Dua Puluh Enam) hadir." & vbCr, doc.Content.Text)
                      Assert.False(Application.OpenForms.OfType(Of FrmTerbilangTgl)().Any())
+                     ' TerbilangTgl, which the dialog calls first, gives its text back through its result.
+                     Dim hasil As String = ""
+                     Assert.True(TerbilangTgl("2026-08-17", hasil))
+                     Assert.Equal("Senin, tanggal tujuh belas Agustus tahun dua ribu dua puluh enam (17-08-2026)", hasil)
                  End Sub)
     End Sub
 
