@@ -336,7 +336,7 @@ Public Class FrmCetak
         End If
     End Sub
 
-    Private Sub CmdSimpanSetting_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSimpanSetting.Click
+    Private Sub CmdSimpanSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSimpanSetting.Click
         If SimpanSettingCetak() Then LblStatus.Text = "Simpan setting berhasil"
     End Sub
 

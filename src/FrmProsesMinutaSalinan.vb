@@ -497,7 +497,7 @@ Public Class FrmProsesMinutaSalinan
     End Sub
 
     Private Sub CmdProses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdProses.Click
-        Dim xPro As Integer = 0, BatasI As Integer, CurrPage As Integer, xApps As Word.Application
+        Dim xPro As Integer = 0, VersiWord As Integer, BarisAkhir As Integer, xApps As Word.Application
 
         Try
             xApps = Globals.ThisAddIn.Application
@@ -527,11 +527,11 @@ Public Class FrmProsesMinutaSalinan
             xPro = 2
             If ChkSalinan.Checked = True Then
                 xApps.Selection.EndKey(unit:=Word.WdUnits.wdStory)
-                ' CurrPage holds the line number of the last character on its page, not a page
-                ' number. Above 24 the name block is left out. Answering No closes the dialog
-                ' before any text or shape is added.
-                CurrPage = xApps.Selection.Information(WdInformation.wdFirstCharacterLineNumber)
-                If CurrPage > 24 Then
+                ' BarisAkhir is the line number of the deed's last line on its page. Above 24 the
+                ' name block is left out. Answering No closes the dialog before any text or shape
+                ' is added.
+                BarisAkhir = xApps.Selection.Information(WdInformation.wdFirstCharacterLineNumber)
+                If BarisAkhir > 24 Then
                     If MsgBox("Baris akhir akta > 24 baris. Informasi nama notaris akan tidak ditampilkan!" & vbCr & vbCr & "Lanjutkan proses?", MsgBoxStyle.YesNo, NamaAplikasi) = MsgBoxResult.No Then
                         Me.Close()
                         Exit Sub
@@ -541,8 +541,8 @@ Public Class FrmProsesMinutaSalinan
 
             'mencegah bug ketika disave tidak bisa
             xPro = 3
-            BatasI = xApps.Application.Version
-            If BatasI <> 12 Then 'utk winxp
+            VersiWord = xApps.Application.Version
+            If VersiWord <> 12 Then 'utk winxp
                 ' This is a late-bound call through CObj, so SaveAs2 is resolved at run time; it
                 ' is made only when Word reports a version other than 12.
                 Call CObj(xApps.ActiveDocument).SaveAs2()
@@ -744,8 +744,8 @@ Public Class FrmProsesMinutaSalinan
     End Sub
 
     Sub ProsesGarisPinggir()
-        Dim xPro As Integer = 0, GarisMiring As Integer, X2 As String
-        Dim i As Integer, j As Integer, NamaNotaris As Integer
+        Dim xPro As Integer = 0, GarisMiring As Integer, JmlJudul As String
+        Dim i As Integer, j As Integer, BarisAkhir As Integer
         Dim SisaHal As Integer, PlusBaris As Integer, k As Integer
 
         Try
@@ -753,7 +753,7 @@ Public Class FrmProsesMinutaSalinan
 
             'MENDAPATKAN VARIABLE
             xPro = 1
-            X2 = TxtJmlJudul.Text
+            JmlJudul = TxtJmlJudul.Text
             GarisMiring = 0
             ' The page count is read again because the closing sentences and other steps may have
             ' added pages since Form_Load. The padding, the cap pages and the loop below all use
@@ -764,7 +764,7 @@ Public Class FrmProsesMinutaSalinan
             xPro = 2
             If ChkGarisPinggir.Checked = True Then
                 xApps.Selection.HomeKey(unit:=Word.WdUnits.wdStory)
-                xApps.Selection.MoveDown(unit:=Word.WdUnits.wdLine, Count:=X2)
+                xApps.Selection.MoveDown(unit:=Word.WdUnits.wdLine, Count:=JmlJudul)
                 xApps.Selection.HomeKey(unit:=Word.WdUnits.wdLine)
                 ' The selection runs from the first body line to the end of the document, then its
                 ' end is pulled back one line, so the final line gets no left border.
@@ -813,7 +813,7 @@ Public Class FrmProsesMinutaSalinan
 
                 xApps.Selection.HomeKey(unit:=Word.WdUnits.wdStory)
                 ' Returns to the first body line, where the loop below expects to start drawing.
-                xApps.Selection.MoveDown(unit:=Word.WdUnits.wdLine, Count:=X2)    'ke tag awal akta pertama
+                xApps.Selection.MoveDown(unit:=Word.WdUnits.wdLine, Count:=JmlJudul)    'ke tag awal akta pertama
                 xApps.Selection.HomeKey(unit:=Word.WdUnits.wdLine)
             End If
 
@@ -828,12 +828,12 @@ Public Class FrmProsesMinutaSalinan
             Loop
 
             xApps.Selection.EndKey(unit:=Word.WdUnits.wdStory)
-            NamaNotaris = xApps.Selection.Information(WdInformation.wdFirstCharacterLineNumber)
+            BarisAkhir = xApps.Selection.Information(WdInformation.wdFirstCharacterLineNumber)
 
             'menampilkan nama notaris, kalimat penutup dan meterai di halaman terakhir
             xPro = 8
             ' The name block is typed up to line 24; above it, it is left out, as CmdProses warns.
-            If NamaNotaris <= 24 AndAlso ChkTampilNamaNotaris.Checked = True Then
+            If BarisAkhir <= 24 AndAlso ChkTampilNamaNotaris.Checked = True Then
                 If ChkModel1.Checked = True Then NamaNotarisModel1() Else NamaNotarisModel2()
             End If
 
@@ -866,7 +866,7 @@ Public Class FrmProsesMinutaSalinan
             'jika keterangan notaris tidak ditampilkan
             If ChkTampilNamaNotaris.Checked = False Then k = 0
             'jika baris terakhir akta melebihi 24 baris, lupakan nama notaris
-            If NamaNotaris > 24 Then k = 0
+            If BarisAkhir > 24 Then k = 0
             'mulai
             PlusBaris = PlusBaris + 1 + k
             ' PlusBaris now counts the inserted breaks, plus one line, plus the k lines of the name
@@ -932,7 +932,7 @@ Public Class FrmProsesMinutaSalinan
     Sub GarisMiringAtas()
         Dim xPro As Integer = 0
         Dim GarisVert As Integer, FirstLineIndent As Integer, LeftIndent As Integer       'indent paragraph pertama, indent paragraph kiri
-        Dim PosX As Integer, BindingOffset As Integer, posX1 As Integer, PosY1As As Integer, SudutM As Integer
+        Dim PosX As Integer, BindingOffset As Integer, posX1 As Integer, posX2 As Integer, SudutM As Integer
 
         Try
             Dim xApps As Word.Application = Globals.ThisAddIn.Application
@@ -952,14 +952,14 @@ Public Class FrmProsesMinutaSalinan
             ' and TxtPosGrsTutupAtas 20 give posX1 93, and the line ends 70 pt further right at
             ' 163. The Integer variables round all values to whole points.
             posX1 = PosX + FirstLineIndent + (LeftIndent - BindingOffset) - TxtPosGrsTutupAtas.Text
-            PosY1As = posX1 + 70
+            posX2 = posX1 + 70
             SudutM = TxtSudut.Text
 
             'buat garisnya
             xPro = 4
             ' Page y grows downward, so ending at GarisVert - SudutM makes the line rise by SudutM
             ' points from left to right.
-            With xApps.ActiveDocument.Shapes.AddLine(posX1, GarisVert, PosY1As, GarisVert - SudutM)
+            With xApps.ActiveDocument.Shapes.AddLine(posX1, GarisVert, posX2, GarisVert - SudutM)
                 .Select()
             End With
 
@@ -991,9 +991,9 @@ Public Class FrmProsesMinutaSalinan
 
         Try
             Dim xApps As Word.Application = Globals.ThisAddIn.Application
-            Dim xBatasKiri As Integer, xBatasAtas As Integer, BatasI As Integer
+            Dim xBatasKiri As Integer, xBatasAtas As Integer, VersiWord As Integer
 
-            BatasI = xApps.Application.Version
+            VersiWord = xApps.Application.Version
 
             'mendapatkan batas kiri dan atas
             xPro = 1
@@ -1019,7 +1019,7 @@ Public Class FrmProsesMinutaSalinan
 
             ' Moving into the textbox's text range makes the picture below go inside the textbox.
             ' On version 12 with ChkCap checked, this move is skipped.
-            If BatasI <> 12 Then 'selain xp office 2007
+            If VersiWord <> 12 Then 'selain xp office 2007
                 xApps.Selection.ShapeRange.TextFrame.TextRange.Select()
                 xApps.Selection.Collapse()
             ElseIf ChkCap.Checked = False Then  'jika stempel & cap diambil, cap yang kepakai
@@ -1047,11 +1047,11 @@ Public Class FrmProsesMinutaSalinan
 
     Sub ProsesCap_AwalDanAkhir()
         Dim xPro As Integer = 0
-        Dim BatasI As Integer
+        Dim VersiWord As Integer
 
         Try
             Dim xApps As Word.Application = Globals.ThisAddIn.Application
-            BatasI = xApps.Application.Version
+            VersiWord = xApps.Application.Version
 
             xPro = 1
             If ChkCap.Checked = False Then Exit Sub
@@ -1066,7 +1066,7 @@ Public Class FrmProsesMinutaSalinan
                 .Select()
             End With
 
-            If BatasI <> 12 Then 'selain xp office 2007
+            If VersiWord <> 12 Then 'selain xp office 2007
                 xApps.Selection.ShapeRange.TextFrame.TextRange.Select()
                 xApps.Selection.Collapse()
             End If
@@ -1100,8 +1100,8 @@ Public Class FrmProsesMinutaSalinan
 
         Try
             Dim xApps As Word.Application = Globals.ThisAddIn.Application
-            Dim JmlHal As Integer = 0, BatasI As Integer
-            BatasI = xApps.Application.Version
+            Dim JmlHal As Integer = 0, VersiWord As Integer
+            VersiWord = xApps.Application.Version
 
             'mengisi x cap
             xPro = 1
@@ -1120,7 +1120,7 @@ Public Class FrmProsesMinutaSalinan
                 .Select()
             End With
 
-            If BatasI <> 12 Then 'selain xp office 2007
+            If VersiWord <> 12 Then 'selain xp office 2007
                 xApps.Selection.ShapeRange.TextFrame.TextRange.Select()
                 xApps.Selection.Collapse()
             End If
@@ -1146,11 +1146,11 @@ Public Class FrmProsesMinutaSalinan
         If ChkCap.Checked = False Then Exit Sub
 
         Dim xPro As Integer = 0
-        Dim JmlHal As Integer, xTengah As Integer, BatasI As Integer
+        Dim JmlHal As Integer, xTengah As Integer, VersiWord As Integer
 
         Try
             Dim xApps As Word.Application = Globals.ThisAddIn.Application
-            BatasI = xApps.Application.Version
+            VersiWord = xApps.Application.Version
 
             xPro = 1
             JmlHal = TxtJmlHal.Text
@@ -1173,7 +1173,7 @@ Public Class FrmProsesMinutaSalinan
                 .Select()
             End With
 
-            If BatasI <> 12 Then 'selain xp office 2007
+            If VersiWord <> 12 Then 'selain xp office 2007
                 xApps.Selection.ShapeRange.TextFrame.TextRange.Select()
                 xApps.Selection.Collapse()
             End If
@@ -1213,11 +1213,11 @@ Public Class FrmProsesMinutaSalinan
     Sub ProsesCap_Page(ByVal Page As String)
         If ChkCap.Checked = False Then Exit Sub
 
-        Dim xPro As Integer = 0, BatasI As Integer
+        Dim xPro As Integer = 0, VersiWord As Integer
 
         Try
             Dim xApps As Word.Application = Globals.ThisAddIn.Application
-            BatasI = xApps.Application.Version
+            VersiWord = xApps.Application.Version
 
             'tampilin xcap
             xPro = 1
@@ -1229,7 +1229,7 @@ Public Class FrmProsesMinutaSalinan
                 .Select()
             End With
 
-            If BatasI <> 12 Then 'selain xp office 2007
+            If VersiWord <> 12 Then 'selain xp office 2007
                 xApps.Selection.ShapeRange.TextFrame.TextRange.Select()
                 xApps.Selection.Collapse()
             End If
@@ -1239,13 +1239,13 @@ Public Class FrmProsesMinutaSalinan
             xApps.ActiveWindow.ActivePane.VerticalPercentScrolled = 13
 
             xPro = 4
-            If BatasI <> 12 Then 'selain xp office 2007
+            If VersiWord <> 12 Then 'selain xp office 2007
                 xApps.Selection.ShapeRange.Select()
             End If
 
             xApps.Selection.ShapeRange.Fill.Visible = False
             xApps.Selection.ShapeRange.Line.Visible = False
-            If BatasI <> 12 Then xApps.Selection.Collapse()
+            If VersiWord <> 12 Then xApps.Selection.Collapse()
             xApps = Nothing
 
         Catch ex As Exception
@@ -1422,7 +1422,7 @@ Public Class FrmProsesMinutaSalinan
     Sub GarisMiringBawah()
         Dim xPro As Integer = 0
         Dim GarisVert As Integer, FirstLineIndent As Integer, LeftIndent As Integer       'indent paragraph pertama, indent paragraph kiri
-        Dim PosX As Integer, BindingOffset As Integer, posX1 As Integer, PosY1As As Integer, SudutM As Integer
+        Dim PosX As Integer, BindingOffset As Integer, posX1 As Integer, posX2 As Integer, SudutM As Integer
 
         Try
             Dim xApps As Word.Application = Globals.ThisAddIn.Application
@@ -1441,14 +1441,14 @@ Public Class FrmProsesMinutaSalinan
 
             xPro = 3
             posX1 = PosX + FirstLineIndent + (LeftIndent - BindingOffset) - TxtPosGrsTutupAtas.Text
-            PosY1As = posX1 + 70
+            posX2 = posX1 + 70
             SudutM = TxtSudut.Text
 
             'membuat garisnya
             xPro = 4
             ' Ending at GarisVert + SudutM makes this line fall to the right, mirroring the top
             ' line.
-            With xApps.ActiveDocument.Shapes.AddLine(posX1, GarisVert, PosY1As, GarisVert + SudutM)
+            With xApps.ActiveDocument.Shapes.AddLine(posX1, GarisVert, posX2, GarisVert + SudutM)
                 .Select()
             End With
 

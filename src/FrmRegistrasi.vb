@@ -51,7 +51,7 @@ Public Class FrmRegistrasi
     End Sub
     Sub KirimEmail()
         Dim mStep As Integer = 0
-        Dim objMessage, strEmail, fields, Link As Object
+        Dim objMessage, objConfig, fields, Link As Object
 
         Try
             mStep = 1
@@ -60,8 +60,8 @@ Public Class FrmRegistrasi
             LblProgres.Text = "Koneksi ke server . . . . ."
 
             objMessage = CreateObject("CDO.Message")
-            strEmail = CreateObject("CDO.Configuration")
-            fields = strEmail.Fields
+            objConfig = CreateObject("CDO.Configuration")
+            fields = objConfig.Fields
             Link = "http://schemas.microsoft.com/cdo/configuration/"
             fields.Item(Link & "sendusing") = 2
             mStep = 3
@@ -104,13 +104,13 @@ Public Class FrmRegistrasi
                             vbCrLf & "INFORMASI SOFTWARE : " &
                             vbCrLf & "Software      : talriNix Ms Word " & strVersi &
                             vbCrLf & "ID Hardware   : " & HardwareId
-                .Configuration = strEmail
+                .Configuration = objConfig
                 .send()
             End With
 
             mStep = 5
             objMessage = Nothing
-            strEmail = Nothing
+            objConfig = Nothing
 
             fields = Nothing
             Link = Nothing

@@ -5,23 +5,23 @@ Public Class FrmSetting
     Private Sub FrmSetting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The step number is bumped before each block so the error message names the block that
         ' threw. Keep it in step when adding a block.
-        Dim release As Integer = 0
+        Dim intTahap As Integer = 0
         Dim pesan As Exception
 
         Try
-            release = 1
+            intTahap = 1
             If Not InitApp(True) Then
                 Me.Close()
                 Exit Sub
             End If
 
-            release = 2
+            intTahap = 2
             Me.Text = GetJudul("Setting", True)
             Me.Icon = FrmUtamaX.Icon
 
-            release = 3
+            intTahap = 3
 
-            release = 4
+            intTahap = 4
             ' Any word other than "pukul", including an empty value, selects Jam.
             If LCase(Cfg.Opsi.JamPukul) = "pukul" Then
                 OptPukul.Checked = True
@@ -29,14 +29,14 @@ Public Class FrmSetting
                 OptJam.Checked = True
             End If
 
-            release = 5
+            intTahap = 5
             If LCase(Cfg.Opsi.LebihLewat) = "lebih" Then
                 OptLWLebih.Checked = True
             Else
                 OptLWLewat.Checked = True
             End If
 
-            release = 6
+            intTahap = 6
             ' Only a stored 0 selects Tidak; any other value shows Ya.
             If Cfg.Opsi.AngkaLaluTerbilang = 0 Then
                 OptAngkaLaluTerbilangTidak.Checked = True
@@ -44,14 +44,14 @@ Public Class FrmSetting
                 OptAngkaLaluTerbilangYa.Checked = True
             End If
 
-            release = 7
+            intTahap = 7
             If Cfg.Opsi.SpasiSetelahUang = 0 Then
                 OptStlhMataUangTidak.Checked = True
             Else
                 OptStlhMataUangYa.Checked = True
             End If
 
-            release = 8
+            intTahap = 8
             ' A value other than these three words leaves all three buttons unchecked, and saving
             ' then writes an empty string back.
             Select Case LCase(Cfg.Opsi.KomaLebih)
@@ -60,28 +60,28 @@ Public Class FrmSetting
                 Case "dan" : OptKomaLebihDan.Checked = True
             End Select
 
-            release = 9
+            intTahap = 9
             If Cfg.Opsi.PlusTengahkan = 0 Then
                 OptPlusTengahTidak.Checked = True
             Else
                 OptPlusTengahYa.Checked = True
             End If
 
-            release = 10
+            intTahap = 10
             If Cfg.Opsi.PlusTengahkanJudul = 0 Then
                 OptPlusTengahJudulTidak.Checked = True
             Else
                 OptPlusTengahJudulYa.Checked = True
             End If
 
-            release = 11
+            intTahap = 11
             If Cfg.Opsi.GarisDatarPakaiLine = 0 Then
                 OptGrsDatarTidak.Checked = True
             Else
                 OptGrsDatarYa.Checked = True
             End If
 
-            release = 12
+            intTahap = 12
             ' The setting is saved as a digit string. CInt turns it back into 0 to 3, and text
             ' that is not a number throws here as step 12.
             Select Case CInt(Cfg.Opsi.FormatHariBulan)
@@ -91,21 +91,21 @@ Public Class FrmSetting
                 Case 3 : OptFormatHariBulan3.Checked = True
             End Select
 
-            release = 13
+            intTahap = 13
             If Cfg.Opsi.TambahSpasiSebelumGarisDatar = 0 Then
                 OptSblmGarisDatarTidak.Checked = True
             Else
                 OptSblmGarisDatarYa.Checked = True
             End If
 
-            release = 14
+            intTahap = 14
             If Cfg.Opsi.AturIndentOtomatis = 0 Then
                 OptIndentTidak.Checked = True
             Else
                 OptIndentYa.Checked = True
             End If
 
-            release = 15
+            intTahap = 15
             TxtPemisahJam.Text = Cfg.Opsi.PemisahJam
             CboZonaWaktu.Text = Cfg.Opsi.ZonaWaktu
             TxtWib.Text = Cfg.Opsi.WIB
@@ -115,7 +115,7 @@ Public Class FrmSetting
             TxtMataUangSimbol.Text = Cfg.Opsi.MataUangSimbol
             TxtTitikKoma.Text = Cfg.Opsi.TitikKoma
 
-            release = 16
+            intTahap = 16
             ' Index 0 to 6 follows the combo items Minggu through Sabtu. A stored value outside -1
             ' to 6 throws here and is reported as step 16.
             CmbHariPertama.SelectedIndex = Cfg.Hari.Pertama
@@ -127,7 +127,7 @@ Public Class FrmSetting
             TxtJumat.Text = Cfg.Hari.Jumat
             TxtSabtu.Text = Cfg.Hari.Sabtu
 
-            release = 17
+            intTahap = 17
             TxtJanuari.Text = Cfg.Bulan.Januari
             TxtFebruari.Text = Cfg.Bulan.Februari
             TxtMaret.Text = Cfg.Bulan.Maret
@@ -146,7 +146,7 @@ Public Class FrmSetting
             pesan = ex
             ' Any failure while filling the controls closes the form rather than leaving it half
             ' filled.
-            MsgBox("Form_Load step " & release & " : " & pesan.Message, MsgBoxStyle.Information, NamaAplikasi)
+            MsgBox("Form_Load step " & intTahap & " : " & pesan.Message, MsgBoxStyle.Information, NamaAplikasi)
             Me.Close()
         End Try
     End Sub
@@ -155,13 +155,13 @@ Public Class FrmSetting
     ''' Checks every text field, copies all controls into Cfg, then saves them in one call.
     ''' </summary>
     Private Sub CmdSimpan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdSimpan.Click
-        Dim release As Integer = 0
+        Dim intTahap As Integer = 0
         Dim KomaLebih As String = ""
         Dim FormatHariBulan As String = ""
         Dim pesan As Exception
 
         Try
-            release = 1
+            intTahap = 1
             ' Only zero length is rejected, so a value of only spaces passes. Checks run in field
             ' order and stop at the first empty field, which gets the focus.
             If Len(TxtPemisahJam.Text) = 0 Then
@@ -206,7 +206,7 @@ Public Class FrmSetting
                 Exit Sub
             End If
 
-            release = 2
+            intTahap = 2
             If Len(TxtMinggu.Text) = 0 Then
                 MsgBox("Inputan Hari Minggu wajib diisi", MsgBoxStyle.Information, NamaAplikasi)
                 TxtMinggu.Focus()
@@ -249,7 +249,7 @@ Public Class FrmSetting
                 Exit Sub
             End If
 
-            release = 3
+            intTahap = 3
             If Len(TxtJanuari.Text) = 0 Then
                 MsgBox("Inputan Bulan Januari wajib diisi", MsgBoxStyle.Information, NamaAplikasi)
                 TxtJanuari.Focus()
@@ -322,7 +322,7 @@ Public Class FrmSetting
                 Exit Sub
             End If
 
-            release = 4
+            intTahap = 4
             If OptKomaLebihKoma.Checked Then KomaLebih = "koma"
             If OptKomaLebihLebih.Checked Then KomaLebih = "lebih"
             If OptKomaLebihDan.Checked Then KomaLebih = "dan"
@@ -361,7 +361,7 @@ Public Class FrmSetting
 
             Cfg.Opsi.AturIndentOtomatis = IIf(OptIndentYa.Checked = True, "-1", "0")
 
-            release = 5
+            intTahap = 5
             ' Stores the position in the combo list, not the day name. The value is -1 if nothing
             ' is selected.
             Cfg.Hari.Pertama = CmbHariPertama.SelectedIndex
@@ -373,7 +373,7 @@ Public Class FrmSetting
             Cfg.Hari.Jumat = TxtJumat.Text
             Cfg.Hari.Sabtu = TxtSabtu.Text
 
-            release = 6
+            intTahap = 6
             Cfg.Bulan.Januari = TxtJanuari.Text
             Cfg.Bulan.Februari = TxtFebruari.Text
             Cfg.Bulan.Maret = TxtMaret.Text
@@ -387,7 +387,7 @@ Public Class FrmSetting
             Cfg.Bulan.Nopember = TxtNovember.Text
             Cfg.Bulan.Desember = TxtDesember.Text
 
-            release = 7
+            intTahap = 7
             ' The success message appears only when the save call returns True.
             If SimpanConfigMinutaDkk() Then
                 MsgBox("Setting sudah berhasil disimpan", MsgBoxStyle.Information, NamaAplikasi)
@@ -396,7 +396,7 @@ Public Class FrmSetting
             pesan = ex
             ' On failure the form stays open with the user's input intact, and the message names
             ' the step.
-            MsgBox("CmdSimpan_Click step " & release & " : " & pesan.Message, MsgBoxStyle.Information, NamaAplikasi)
+            MsgBox("CmdSimpan_Click step " & intTahap & " : " & pesan.Message, MsgBoxStyle.Information, NamaAplikasi)
         End Try
     End Sub
 

@@ -25,7 +25,7 @@ Public Class FrmTerbilangAngka
         Dim hasil As String = ""
         Dim step_ke As Integer
         Try
-            Dim MSWordDoc As Microsoft.Office.Interop.Word.Application = Globals.ThisAddIn.Application
+            Dim WApp As Microsoft.Office.Interop.Word.Application = Globals.ThisAddIn.Application
             step_ke = 1
             CmdProses.Focus()
             Application.DoEvents()
@@ -76,10 +76,10 @@ Public Class FrmTerbilangAngka
             End If
 
             step_ke = 7
-            MSWordDoc.Selection.TypeText(hasil)
+            WApp.Selection.TypeText(hasil)
             step_ke = 8
             Me.Close()
-            MSWordDoc = Nothing
+            WApp = Nothing
         Catch ex As Exception
             ' step_ke names the last step reached, so the message shows where it failed.
             MsgBox("CmdProses_Click step " & step_ke & " : " & ex.Message, MsgBoxStyle.Information, NamaAplikasi)

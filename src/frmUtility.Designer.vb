@@ -28,7 +28,7 @@ Partial Class FrmUtility
         Me.CmdHapusTrackChanges = New System.Windows.Forms.Button()
         Me.CmdHapusTabStops = New System.Windows.Forms.Button()
         Me.CmdOdbcManager = New System.Windows.Forms.Button()
-        Me.Command2 = New System.Windows.Forms.Button()
+        Me.CmdSetting = New System.Windows.Forms.Button()
         Me.CmdRegionalOptional = New System.Windows.Forms.Button()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.CmdTutup = New System.Windows.Forms.Button()
@@ -89,14 +89,14 @@ Partial Class FrmUtility
         Me.CmdOdbcManager.Text = "Buka ODBC Manager"
         Me.CmdOdbcManager.UseVisualStyleBackColor = True
         '
-        'Command2
+        'CmdSetting
         '
-        Me.Command2.Location = New System.Drawing.Point(12, 210)
-        Me.Command2.Name = "Command2"
-        Me.Command2.Size = New System.Drawing.Size(274, 29)
-        Me.Command2.TabIndex = 6
-        Me.Command2.Text = "Setting talriNix Ms Word"
-        Me.Command2.UseVisualStyleBackColor = True
+        Me.CmdSetting.Location = New System.Drawing.Point(12, 210)
+        Me.CmdSetting.Name = "CmdSetting"
+        Me.CmdSetting.Size = New System.Drawing.Size(274, 29)
+        Me.CmdSetting.TabIndex = 6
+        Me.CmdSetting.Text = "Setting talriNix Ms Word"
+        Me.CmdSetting.UseVisualStyleBackColor = True
         '
         'CmdRegionalOptional
         '
@@ -136,7 +136,7 @@ Partial Class FrmUtility
         Me.ClientSize = New System.Drawing.Size(298, 398)
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.CmdRegionalOptional)
-        Me.Controls.Add(Me.Command2)
+        Me.Controls.Add(Me.CmdSetting)
         Me.Controls.Add(Me.CmdOdbcManager)
         Me.Controls.Add(Me.CmdHapusTabStops)
         Me.Controls.Add(Me.CmdHapusTrackChanges)
@@ -160,7 +160,7 @@ Partial Class FrmUtility
     Friend WithEvents CmdHapusTrackChanges As System.Windows.Forms.Button
     Friend WithEvents CmdHapusTabStops As System.Windows.Forms.Button
     Friend WithEvents CmdOdbcManager As System.Windows.Forms.Button
-    Friend WithEvents Command2 As System.Windows.Forms.Button
+    Friend WithEvents CmdSetting As System.Windows.Forms.Button
     Friend WithEvents CmdRegionalOptional As System.Windows.Forms.Button
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents CmdTutup As System.Windows.Forms.Button

@@ -23,8 +23,8 @@ System.EventArgs) Handles MyBase.Load
     End Sub
 
 
-    Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As _
-    System.EventArgs) Handles Command2.Click
+    Private Sub CmdSetting_Click(ByVal sender As System.Object, ByVal e As _
+    System.EventArgs) Handles CmdSetting.Click
         Dim s As New FrmSetting()
         ' Shown modeless, so this dialog stays open.
         s.Show()

@@ -71,7 +71,7 @@ Public Class SettingTests
         Host.Run(Sub()
                      Host.Keep(Sub()
                               FungsiF12()
-                              Application.OpenForms.OfType(Of FrmUtility)().Single().Command2.PerformClick()
+                              Application.OpenForms.OfType(Of FrmUtility)().Single().CmdSetting.PerformClick()
                               Dim f As FrmSetting = Application.OpenForms.OfType(Of FrmSetting)().Single()
                               f.TxtPemisahJam.Text = ":" : f.CboZonaWaktu.Text = "WITA" : f.TxtWita.Text = "Waktu Tengah"
                               f.TxtTitikKoma.Text = "," : f.CmbHariPertama.SelectedIndex = 1 : f.TxtJanuari.Text = "Jan"
