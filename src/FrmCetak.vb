@@ -15,7 +15,7 @@ Public Class FrmCetak
             ' Each sheet folds into four pages, so the count must be a multiple of 4. For example,
             ' 12 pages gives 3 sheets.
             If xJmlHal Mod 4 <> 0 Then
-                MsgBox("Jumlah halaman wajib minimal 4 halaman atau kelipatan 4, misal 8, 12, 16, 20, 24, dan sebagainya." & Chr(13) & Chr(10) & Chr(13) & Chr(10) & "Silahkan 'Proses Minuta/Salinan' dulu atau tambahkan halaman secara manual dengan isi baris-baris kosong supaya jumlah halamannya jadi kelipatan 4 lembar.", MsgBoxStyle.Information, NamaAplikasi)
+                MsgBox("Jumlah halaman wajib minimal 4 halaman atau kelipatan 4, misal 8, 12, 16, 20, 24, dan sebagainya." & vbCrLf & vbCrLf & "Silahkan 'Proses Minuta/Salinan' dulu atau tambahkan halaman secara manual dengan isi baris-baris kosong supaya jumlah halamannya jadi kelipatan 4 lembar.", MsgBoxStyle.Information, NamaAplikasi)
                 Me.Close()
                 Exit Sub
             End If
@@ -55,17 +55,13 @@ Public Class FrmCetak
 
     Private Sub CmbGantiPrinter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbGantiPrinter.Click
         Dim xprn As PrintDialog
-        Dim xprnTemp As String
         Try
-            Dim WApp As Microsoft.Office.Interop.Word.Application = Globals.ThisAddIn.Application
             xprn = New PrintDialog
-            xprnTemp = TxtDefaultPrinter.Text
             ' This only updates the text box with the printer chosen in the dialog. Word's active
             ' printer changes when CetakAkta prints.
             xprn.PrinterSettings.PrinterName = TxtDefaultPrinter.Text
             xprn.ShowDialog()
             TxtDefaultPrinter.Text = xprn.PrinterSettings.PrinterName
-            WApp = Nothing
         Catch ex As Exception
             MsgBox("CmbGantiPrinter_Click : " & ex.Message, MsgBoxStyle.Information, NamaAplikasi)
         End Try
@@ -318,11 +314,11 @@ Public Class FrmCetak
             ' items exactly.
             Select Case CmbPrinter.Text
                 Case "Dot Matrix/Duplex"
-                    LblStatus.Text = "Jenis printer dot matrix atau laser yang punya fasilitas duplex." & Chr(13) & Chr(10) & "Contoh Dot Matrix : Epson LQ-2180, Epson LQ-2170" & Chr(13) & Chr(10) & "Contoh LaserJet : Xerox DP 2065, Xerox DP 3035, HP 8150 ND"
+                    LblStatus.Text = "Jenis printer dot matrix atau laser yang punya fasilitas duplex." & vbCrLf & "Contoh Dot Matrix : Epson LQ-2180, Epson LQ-2170" & vbCrLf & "Contoh LaserJet : Xerox DP 2065, Xerox DP 3035, HP 8150 ND"
                 Case "LaserJet/DeskJet [Depan]"
-                    LblStatus.Text = "Jenis printer deskJet atau laserjet yang dapat menggunakan kertas A3 dan posisi penyimpan kertas di depan printer." & Chr(13) & Chr(10) & "Contoh : HP DeskJet 7100, HP DeskJet 1280"
+                    LblStatus.Text = "Jenis printer deskJet atau laserjet yang dapat menggunakan kertas A3 dan posisi penyimpan kertas di depan printer." & vbCrLf & "Contoh : HP DeskJet 7100, HP DeskJet 1280"
                 Case "LaserJet/DeskJet [Belakang]"
-                    LblStatus.Text = "Jenis printer deskJet atau laserjet yang dapat menggunakan kertas A3 dan posisi penyimpan kertas di belakang printer. " & Chr(13) & Chr(10) & "Contoh : Canon iX4000, Epson Stylus Photo 1390"
+                    LblStatus.Text = "Jenis printer deskJet atau laserjet yang dapat menggunakan kertas A3 dan posisi penyimpan kertas di belakang printer. " & vbCrLf & "Contoh : Canon iX4000, Epson Stylus Photo 1390"
             End Select
         Catch ex As Exception
             MsgBox("CmbPrinter_SelectedIndexChanged : " & ex.Message, MsgBoxStyle.Information, lorraLor.NamaAplikasi)

@@ -146,7 +146,7 @@ Public Class FrmCetakFormPPAT
                 ' Full brightness renders pictures blank white, so the form image drops out and
                 ' only the typed content prints onto the pre-printed paper. Brightness runs from 0
                 ' to 1.
-                .Selection.ShapeRange.PictureFormat.Brightness = CSng(1)
+                .Selection.ShapeRange.PictureFormat.Brightness = 1
 
                 With .Options
                     .UpdateFieldsAtPrint = False
@@ -179,7 +179,7 @@ Public Class FrmCetakFormPPAT
                 step_error = 5
                 ' This sets brightness back to Word's normal 0.5 so the form image shows again on
                 ' screen. It must come after PrintOut.
-                .Selection.ShapeRange.PictureFormat.Brightness = CSng(0.5)
+                .Selection.ShapeRange.PictureFormat.Brightness = 0.5
 
                 With .Options
                     .UpdateFieldsAtPrint = False
@@ -215,7 +215,7 @@ Public Class FrmCetakFormPPAT
         Catch ex As Exception
             ' step_error tells which printing stage failed. A failed PrintOut still gets the form
             ' image back on screen, and the hidden form is shown again.
-            If step_error = 4 Then Globals.ThisAddIn.Application.Selection.ShapeRange.PictureFormat.Brightness = CSng(0.5)
+            If step_error = 4 Then Globals.ThisAddIn.Application.Selection.ShapeRange.PictureFormat.Brightness = 0.5
             MsgBox("CmdCetak_Click step " & step_error & " : " & ex.Message, MsgBoxStyle.Information, ModConfig.NamaAplikasi)
             Me.Show()
         End Try
@@ -223,7 +223,7 @@ Public Class FrmCetakFormPPAT
 
     Private Sub CmdTutup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdTutup.Click
         Try
-            With Globals.ThisAddIn.Application()
+            With Globals.ThisAddIn.Application
                 .ActiveDocument.Shapes.SelectAll()
                 ' Collapse keeps the shapes from being left selected in the document after
                 ' closing.

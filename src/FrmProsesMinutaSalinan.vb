@@ -690,7 +690,7 @@ Public Class FrmProsesMinutaSalinan
             ' Uses the stored Cfg sentence, not TxtBahasaBaris1, so edits made in the dialog reach
             ' the document only after Simpan Setting. The font is set on the selection first so
             ' the typed text takes the deed font and size.
-            xApps.Selection.TypeText((Cfg.Penutup.IsiBahasa1Baris1))
+            xApps.Selection.TypeText(Cfg.Penutup.IsiBahasa1Baris1)
             GarisDatar1Baris_Cara2(True)
 
             'setting untuk baris kedua
@@ -699,7 +699,7 @@ Public Class FrmProsesMinutaSalinan
             xApps.Selection.Font.Name = Cfg.Akta.JenisHuruf
             xApps.Selection.Font.Size = Cfg.Akta.UkuranHuruf
             xApps.Selection.Font.Spacing = 0
-            xApps.Selection.TypeText((Cfg.Penutup.IsiBahasa1Baris2))
+            xApps.Selection.TypeText(Cfg.Penutup.IsiBahasa1Baris2)
             GarisDatar1Baris_Cara2(True)
 
             xApps = Nothing
@@ -724,7 +724,7 @@ Public Class FrmProsesMinutaSalinan
             xApps.Selection.Font.Size = Cfg.Akta.UkuranHuruf
             xApps.Selection.Font.Spacing = 0
             ' Same as PenutupSalinanBahasa1, but with the second language's stored sentences.
-            xApps.Selection.TypeText((Cfg.Penutup.IsiBahasa2Baris1))
+            xApps.Selection.TypeText(Cfg.Penutup.IsiBahasa2Baris1)
             GarisDatar1Baris_Cara2(True)
 
             'setting untuk baris kedua
@@ -733,7 +733,7 @@ Public Class FrmProsesMinutaSalinan
             xApps.Selection.Font.Name = Cfg.Akta.JenisHuruf
             xApps.Selection.Font.Size = Cfg.Akta.UkuranHuruf
             xApps.Selection.Font.Spacing = 0
-            xApps.Selection.TypeText((Cfg.Penutup.IsiBahasa2Baris2))
+            xApps.Selection.TypeText(Cfg.Penutup.IsiBahasa2Baris2)
             GarisDatar1Baris_Cara2(True)
 
             xApps = Nothing
@@ -744,7 +744,7 @@ Public Class FrmProsesMinutaSalinan
     End Sub
 
     Sub ProsesGarisPinggir()
-        Dim xPro As Integer = 0, GarisMiring As Integer, JmlJudul As String
+        Dim xPro As Integer = 0, JmlJudul As String
         Dim i As Integer, j As Integer, BarisAkhir As Integer
         Dim SisaHal As Integer, PlusBaris As Integer, k As Integer
 
@@ -754,7 +754,6 @@ Public Class FrmProsesMinutaSalinan
             'MENDAPATKAN VARIABLE
             xPro = 1
             JmlJudul = TxtJmlJudul.Text
-            GarisMiring = 0
             ' The page count is read again because the closing sentences and other steps may have
             ' added pages since Form_Load. The padding, the cap pages and the loop below all use
             ' this refreshed value.
@@ -1013,7 +1012,7 @@ Public Class FrmProsesMinutaSalinan
 
             xPro = 3
             With xApps.ActiveDocument.Shapes.AddTextbox(
-                (Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal), xBatasKiri, xBatasAtas, 100, 100)
+                Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, xBatasKiri, xBatasAtas, 100, 100)
                 .Select()
             End With
 
@@ -1062,7 +1061,7 @@ Public Class FrmProsesMinutaSalinan
             ' that ran before. ProsesGarisPinggir returns to the start, and ProsesStempel may have
             ' moved the selection to the stamp page.
             With xApps.ActiveDocument.Shapes.AddTextbox(
-                (Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal), 20, 20, 135, 42)
+                Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, 20, 20, 135, 42)
                 .Select()
             End With
 
@@ -1116,7 +1115,7 @@ Public Class FrmProsesMinutaSalinan
             End If
             xPro = 2
             With xApps.ActiveDocument.Shapes.AddTextbox(
-                (Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal), 20, 20, 135, 42)
+                Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, 20, 20, 135, 42)
                 .Select()
             End With
 
@@ -1169,7 +1168,7 @@ Public Class FrmProsesMinutaSalinan
             'mengisi x cap
             xPro = 3
             With xApps.ActiveDocument.Shapes.AddTextbox(
-                (Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal), 20, 20, 135, 42)
+                Microsoft.Office.Core.MsoTextOrientation.msoTextOrientationHorizontal, 20, 20, 135, 42)
                 .Select()
             End With
 
@@ -1275,7 +1274,7 @@ Public Class FrmProsesMinutaSalinan
             ' The left indent is in cm; for example, 10 cm is about 283.5 pt. Bold and underline
             ' are set before typing so they cover only the name, and they are turned off before
             ' the next paragraph.
-            xApps.Selection.ParagraphFormat.LeftIndent = xApps.Application.CentimetersToPoints(CType(TxtBatasKiriNamaNotaris.Text, String))
+            xApps.Selection.ParagraphFormat.LeftIndent = xApps.Application.CentimetersToPoints(TxtBatasKiriNamaNotaris.Text)
             xApps.Selection.TypeText(TxtNotaris.Text)
 
             xPro = 3
@@ -1306,7 +1305,7 @@ Public Class FrmProsesMinutaSalinan
 
             xPro = 2
             With xApps.Selection.ParagraphFormat
-                .LeftIndent = .Application.CentimetersToPoints(CType(TxtBatasKiriNamaNotaris.Text, String))
+                .LeftIndent = .Application.CentimetersToPoints(TxtBatasKiriNamaNotaris.Text)
                 .SpaceBeforeAuto = 0
                 .SpaceAfterAuto = 0
             End With
@@ -1314,7 +1313,7 @@ Public Class FrmProsesMinutaSalinan
             xPro = 3
             xApps.Selection.ParagraphFormat.Alignment = Word.WdParagraphAlignment.wdAlignParagraphCenter
             xApps.Selection.Font.Bold = 0
-            xApps.Selection.TypeText((TxtKet.Text))
+            xApps.Selection.TypeText(TxtKet.Text)
             xApps.Selection.TypeParagraph()
             xApps.Selection.TypeParagraph()
             xApps.Selection.TypeParagraph()
@@ -1322,7 +1321,7 @@ Public Class FrmProsesMinutaSalinan
 
             xPro = 4
             xApps.Selection.Font.Bold = -1
-            xApps.Selection.TypeText((TxtNotaris.Text))
+            xApps.Selection.TypeText(TxtNotaris.Text)
             xApps = Nothing
 
         Catch ex As Exception

@@ -6,7 +6,6 @@ Public Class FrmSetting
         ' The step number is bumped before each block so the error message names the block that
         ' threw. Keep it in step when adding a block.
         Dim intTahap As Integer = 0
-        Dim pesan As Exception
 
         Try
             intTahap = 1
@@ -143,10 +142,9 @@ Public Class FrmSetting
             TxtNovember.Text = Cfg.Bulan.Nopember
             TxtDesember.Text = Cfg.Bulan.Desember
         Catch ex As Exception
-            pesan = ex
             ' Any failure while filling the controls closes the form rather than leaving it half
             ' filled.
-            MsgBox("Form_Load step " & intTahap & " : " & pesan.Message, MsgBoxStyle.Information, NamaAplikasi)
+            MsgBox("Form_Load step " & intTahap & " : " & ex.Message, MsgBoxStyle.Information, NamaAplikasi)
             Me.Close()
         End Try
     End Sub
@@ -158,7 +156,6 @@ Public Class FrmSetting
         Dim intTahap As Integer = 0
         Dim KomaLebih As String = ""
         Dim FormatHariBulan As String = ""
-        Dim pesan As Exception
 
         Try
             intTahap = 1
@@ -393,10 +390,9 @@ Public Class FrmSetting
                 MsgBox("Setting sudah berhasil disimpan", MsgBoxStyle.Information, NamaAplikasi)
             End If
         Catch ex As Exception
-            pesan = ex
             ' On failure the form stays open with the user's input intact, and the message names
             ' the step.
-            MsgBox("CmdSimpan_Click step " & intTahap & " : " & pesan.Message, MsgBoxStyle.Information, NamaAplikasi)
+            MsgBox("CmdSimpan_Click step " & intTahap & " : " & ex.Message, MsgBoxStyle.Information, NamaAplikasi)
         End Try
     End Sub
 

@@ -12,7 +12,6 @@ Partial Public Class FrmSettingAkta
 
         Try
             stp = 1
-            ' Close does not leave this handler, so the remaining steps still run.
             If Not InitApp(True) Then Me.Close() : Exit Sub
 
             stp = 2
@@ -96,9 +95,9 @@ Partial Public Class FrmSettingAkta
             Cfg.Akta.UkuranGarisDatar = CmbFontSizeGarisDatar.Text
             Cfg.Akta.PosisiHuruf = CmbFontPosition.Text
 
-            Cfg.Akta.HapusBarisKosong = JadiNolMinSatu(CStr(ChkHapusBaris.Checked))
-            Cfg.Akta.HapusTrackChanges = JadiNolMinSatu(CStr(ChkTrackChanges.Checked))
-            Cfg.Akta.HapusTabStops = JadiNolMinSatu(CStr(ChkHapusTabStop.Checked))
+            Cfg.Akta.HapusBarisKosong = JadiNolMinSatu(ChkHapusBaris.Checked)
+            Cfg.Akta.HapusTrackChanges = JadiNolMinSatu(ChkTrackChanges.Checked)
+            Cfg.Akta.HapusTabStops = JadiNolMinSatu(ChkHapusTabStop.Checked)
 
             stp = 2
             ' When False, only the in-memory configuration changes and no message appears.

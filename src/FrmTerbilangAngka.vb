@@ -1,19 +1,15 @@
 Public Class FrmTerbilangAngka
 
     Private Sub FrmTerbilangAngka_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim IkutSimbol As Integer = 0
         Try
             '1.init app
-            IkutSimbol = 1
             If InitApp(True) = False Then : Me.Close() : Exit Sub : End If
 
             '--Init Form--------------------------------------------------------------------
             '2.icon
-            IkutSimbol = 2
             Me.Icon = FrmUtamaX.Icon
 
             '3.set nilai cbojam
-            IkutSimbol = 3
             ' On a DropDownList combo this only selects when the value matches WIB, WITA or WIT.
             CboJam.Text = Cfg.Opsi.ZonaWaktu
         Catch ex As Exception

@@ -26,11 +26,9 @@ Public Class FrmTerbilangTgl
             tStep = 4
             Dim hari As String
             Dim bulan As String
-            Dim tahun As String
 
             hari = CStr(DateAndTime.Day(Now))
             bulan = CStr(Month(Now))
-            tahun = CStr(Year(Now))
 
 
             ' Pads to two digits, e.g. 5 becomes 05.

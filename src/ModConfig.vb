@@ -1,7 +1,5 @@
 Imports System.Windows.Forms.Form
 Imports lorraLor.FrmUtama
-Imports lorraLor.FrmDetailOpsi
-Imports lorraLor.FrmProses
 
 ''' <summary>
 ''' Global settings and state for the add-in. Cfg holds every setting once LoadConfig has run; the

@@ -7,7 +7,7 @@ Public Module ModEmail
 
     Public Function SendEmail(ByVal StrTo As String, ByVal StrToNama As String, ByVal StrJudul As String, ByVal StrHtml As String, Optional StrUrlEmail As String = "", Optional StrCc As String = "", Optional StrCcNama As String = "", Optional StrBcc As String = "", Optional StrBccNama As String = "", Optional StrFileAttachment As String = "", Optional IsHTML As Boolean = True) As ClsResult
         Dim R As New ClsResult  ' harus di New'kan
-        Dim I, ITo, CCTo, BCCTo As Integer
+        Dim I, ITo As Integer
         Dim MailAttach As Attachment
         Dim MailMsg As MailMessage
         Dim From As System.Net.Mail.MailAddress
@@ -112,7 +112,7 @@ Public Module ModEmail
                         ' Each path is opened when the Attachment is created, so a missing file
                         ' fails here at step 9 before anything is sent.
                         MailAttach = New System.Net.Mail.Attachment(
-                            (GetParm(xFileAttachment, ITo)))
+                            GetParm(xFileAttachment, ITo))
                         MailMsg.Attachments.Add(MailAttach)
                     Next
                 End If
@@ -155,11 +155,8 @@ Public Module ModEmail
     Public Function ParmCnt(ByVal data As String) As Integer
         ' Menghitung Jumlah Parameter yang dibatasi tanda koma
         On Error Resume Next
-        Dim parm() As String, Loops
-        Dim Hasil As Integer
-        Hasil = 0
+        Dim parm() As String
         parm = Split(data, ",")
-        Hasil = parm.Count
         ParmCnt = parm.Count
     End Function
 

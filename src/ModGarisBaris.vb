@@ -66,7 +66,7 @@ Module ModGarisBaris
             Next
             myApp = Nothing
         Catch ex As Exception
-            MsgBox(("SetIndentParagraph step " & step1 & " : " & ex.Message), MsgBoxStyle.Information, NamaAplikasi)
+            MsgBox("SetIndentParagraph step " & step1 & " : " & ex.Message, MsgBoxStyle.Information, NamaAplikasi)
         End Try
 
     End Sub
@@ -88,7 +88,7 @@ Module ModGarisBaris
             End If
             myApp = Nothing
         Catch ex As Exception
-            MsgBox(("TengahkanKata_Cara2 step " & step1 & " : " & ex.Message), MsgBoxStyle.Information, NamaAplikasi)
+            MsgBox("TengahkanKata_Cara2 step " & step1 & " : " & ex.Message, MsgBoxStyle.Information, NamaAplikasi)
         End Try
 
     End Sub
@@ -176,7 +176,7 @@ Module ModGarisBaris
 
         Catch ex As Exception
             Globals.ThisAddIn.Application.ScreenUpdating = True
-            MsgBox(("GarisDatarTengahKata step " & step1 & " : " & ex.Message), MsgBoxStyle.Information, NamaAplikasi)
+            MsgBox("GarisDatarTengahKata step " & step1 & " : " & ex.Message, MsgBoxStyle.Information, NamaAplikasi)
         End Try
 
     End Sub

@@ -7,14 +7,12 @@ Public Class FrmUtility
     Private Sub FrmUtility_Load(ByVal sender As System.Object, ByVal e As _
 System.EventArgs) Handles MyBase.Load
         ' Load errors are ignored, so the dialog still opens.
-        Dim strTmp As Integer = 0
         Try
-            strTmp = 1
             If Not InitApp(True) Then
                 Me.Close()
                 Exit Sub
             End If
-            strTmp = 2 : Me.Text = CStr(GetJudul("Utility", True))
+            Me.Text = GetJudul("Utility", True)
             Me.Icon = ModConfig.FrmUtamaX.Icon
 
         Catch ex As Exception
@@ -51,8 +49,8 @@ System.EventArgs) Handles MyBase.Load
         Dim result As Integer
         result = MsgBox("Posisi kursor harus pada akhir akta" & vbCr & _
                         "Hapus sisa baris kosong?", MsgBoxStyle.YesNo, "Konfirmasi")
-        ' 6 is the Yes result of a YesNo message box; No leaves the document unchanged.
-        If result = 6 Then
+        ' No leaves the document unchanged.
+        If result = MsgBoxResult.Yes Then
             With Globals.ThisAddIn.Application
                 ' EndKey with wdExtend selects from the cursor to the end of the document, and
                 ' TypeBackspace deletes that selection, so anything after the cursor is removed,
